@@ -17,7 +17,7 @@ Partial Module 帳票作成
         On Error Resume Next
 
         If IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\週間シフト表(" & 担当割当.cbo実施年月1.Text & ").xlsx") Then
-            Kill(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\週間シフト表(" & 担当割当.cbo実施年月1.Text & ")).xlsx")
+            Kill(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\週間シフト表(" & 担当割当.cbo実施年月1.Text & ").xlsx")
         End If
 
         Dim cnn As OleDbConnection

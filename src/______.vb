@@ -37,7 +37,7 @@ Public Class プリント枚数
 
             ' The query filters on cbo実施年月0 but the file name uses cbo実施年月1, so both must name the
             ' same month for the page count to fit the file.
-            strFilename = "C:\Users\Owner\Documents\実施記録兼確認書(" & 担当割当.cbo介護スタッフ.Text & "-" & 担当割当.cbo実施年月1.Text & ").xlsx" 'エクセルファイル名を取得    
+            strFilename = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\実施記録兼確認書(" & 担当割当.cbo介護スタッフ.Text & "_" & 担当割当.cbo実施年月1.Text & ").xlsx" 'エクセルファイル名を取得    
             strSheetName = "Sheet1" 'シート名を指定
 
             xlApp = CreateObject("Excel.Application") 'エクセルを起動
@@ -69,7 +69,7 @@ Public Class プリント枚数
 
         If 実施計画表.Visible = True Then
 
-            strFilename = "C:\Users\Owner\Documents\実施計画表(" & 担当割当.cbo介護スタッフ.Text & "-" & 担当割当.cbo実施年月1.Text & ").xlsx" 'エクセルファイル名を取得    
+            strFilename = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\実施計画表(" & 担当割当.cbo介護スタッフ.Text & "_" & 担当割当.cbo実施年月1.Text & ").xlsx" 'エクセルファイル名を取得    
             strSheetName = "Sheet1" 'シート名を指定
 
             xlApp = CreateObject("Excel.Application") 'エクセルを起動
@@ -100,7 +100,7 @@ Public Class プリント枚数
         If frm週間シフト表.Visible = True Then
 
             ' This file name has only the month, not the caregiver.
-            strFilename = "C:\Users\Owner\Documents\週間シフト表(" & 担当割当.cbo実施年月1.Text & ").xlsx" 'エクセルファイル名を取得    
+            strFilename = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\週間シフト表(" & 担当割当.cbo実施年月1.Text & ").xlsx" 'エクセルファイル名を取得    
             strSheetName = "Sheet1" 'シート名を指定
 
             xlApp = CreateObject("Excel.Application") 'エクセルを起動
