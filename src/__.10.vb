@@ -131,7 +131,7 @@ Partial Class 登録
         ' When no row matches, txtSMTP keeps whatever text it already has.
         If dt.Rows.Count > 0 Then
 
-            txtSMTP.Text = dt(0)("SMTP").ToString()
+            txtSMTP.Text = dt.Rows(0)("SMTP").ToString()
 
         End If
 

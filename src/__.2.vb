@@ -35,7 +35,7 @@ Partial Public Class 登録
         ' Expects at least one registration row, and only the first row decides. A DBNull SMTP
         ' value also gives "" through ToString, so the SMTP fields show whenever nothing is
         ' stored.
-        If Table(0)("SMTP").ToString <> "" Then
+        If Table.Rows(0)("SMTP").ToString <> "" Then
             lblSMTP.Visible = False
             txtSMTP.Visible = False
             Panel12.Visible = False
@@ -60,31 +60,31 @@ Partial Public Class 登録
         If Table2.Rows.Count <> 0 Then
             ' Boxes are only ever ticked here, never cleared, so a box already ticked keeps its
             ' state when the stored value is not "True".
-            If Table2(0)("出勤日月") = "True" Then
+            If Table2.Rows(0)("出勤日月") = "True" Then
                 chk出勤日月.Checked = True
             End If
 
-            If Table2(0)("出勤日火") = "True" Then
+            If Table2.Rows(0)("出勤日火") = "True" Then
                 chk出勤日火.Checked = True
             End If
 
-            If Table2(0)("出勤日水") = "True" Then
+            If Table2.Rows(0)("出勤日水") = "True" Then
                 chk出勤日水.Checked = True
             End If
 
-            If Table2(0)("出勤日木") = "True" Then
+            If Table2.Rows(0)("出勤日木") = "True" Then
                 chk出勤日木.Checked = True
             End If
 
-            If Table2(0)("出勤日金") = "True" Then
+            If Table2.Rows(0)("出勤日金") = "True" Then
                 chk出勤日金.Checked = True
             End If
 
-            If Table2(0)("出勤日土") = "True" Then
+            If Table2.Rows(0)("出勤日土") = "True" Then
                 chk出勤日土.Checked = True
             End If
 
-            If Table2(0)("出勤日日") = "True" Then
+            If Table2.Rows(0)("出勤日日") = "True" Then
                 chk出勤日日.Checked = True
             End If
         End If

@@ -142,16 +142,16 @@ Partial Public Class 登録
         If OleDst.Rows.Count > 0 Then
             ' A 4-character value is used as is, and 3 or 2 characters get two leading spaces. Any
             ' other length leaves the field unchanged.
-            If Len(OleDst(0)("SIGAI").ToString()) = 4 Then
-                txt事業所連絡先.Text = OleDst(0)("SIGAI").ToString()
+            If Len(OleDst.Rows(0)("SIGAI").ToString()) = 4 Then
+                txt事業所連絡先.Text = OleDst.Rows(0)("SIGAI").ToString()
             End If
 
-            If Len(OleDst(0)("SIGAI").ToString()) = 3 Then
-                txt事業所連絡先.Text = "  " + OleDst(0)("SIGAI").ToString()
+            If Len(OleDst.Rows(0)("SIGAI").ToString()) = 3 Then
+                txt事業所連絡先.Text = "  " + OleDst.Rows(0)("SIGAI").ToString()
             End If
 
-            If Len(OleDst(0)("SIGAI").ToString()) = 2 Then
-                txt事業所連絡先.Text = "  " + OleDst(0)("SIGAI").ToString()
+            If Len(OleDst.Rows(0)("SIGAI").ToString()) = 2 Then
+                txt事業所連絡先.Text = "  " + OleDst.Rows(0)("SIGAI").ToString()
             End If
         End If
 

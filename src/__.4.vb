@@ -127,8 +127,8 @@ System.Text.Encoding.GetEncoding("Shift_JIS"))
         adapter2.Fill(table2)
         ' Only the first row's SIGAI is used, and it overwrites both phone and fax.
         If table2.Rows.Count > 0 Then
-            txt実施者連絡先.Text = "(" & table2(0)("SIGAI").ToString & ")-"
-            txtFAX.Text = "(" & table2(0)("SIGAI").ToString & ")-"
+            txt実施者連絡先.Text = "(" & table2.Rows(0)("SIGAI").ToString & ")-"
+            txtFAX.Text = "(" & table2.Rows(0)("SIGAI").ToString & ")-"
         End If
 
         sr.Close()

@@ -117,15 +117,15 @@ Partial Public Class 登録
             adapt.Fill(dt)
             ' Expects at least one row for the name. With none, indexing row 0 throws and the rest
             ' of this handler is skipped. With duplicate names, only the first row is shown.
-            If dt(0)("出勤日月") = True Then chk出勤日月.Checked = True Else chk出勤日月.Checked = False
-            If dt(0)("出勤日火") = True Then chk出勤日火.Checked = True Else chk出勤日火.Checked = False
-            If dt(0)("出勤日水") = True Then chk出勤日水.Checked = True Else chk出勤日水.Checked = False
-            If dt(0)("出勤日木") = True Then chk出勤日木.Checked = True Else chk出勤日木.Checked = False
-            If dt(0)("出勤日金") = True Then chk出勤日金.Checked = True Else chk出勤日金.Checked = False
-            If dt(0)("出勤日土") = True Then chk出勤日土.Checked = True Else chk出勤日土.Checked = False
-            If dt(0)("出勤日日") = True Then chk出勤日日.Checked = True Else chk出勤日日.Checked = False
-            txt勤務時間帯開始.Text = dt(0)("勤務時間開始").ToString
-            txt勤務時間帯終了.Text = dt(0)("勤務時間終了").ToString
+            If dt.Rows(0)("出勤日月") = True Then chk出勤日月.Checked = True Else chk出勤日月.Checked = False
+            If dt.Rows(0)("出勤日火") = True Then chk出勤日火.Checked = True Else chk出勤日火.Checked = False
+            If dt.Rows(0)("出勤日水") = True Then chk出勤日水.Checked = True Else chk出勤日水.Checked = False
+            If dt.Rows(0)("出勤日木") = True Then chk出勤日木.Checked = True Else chk出勤日木.Checked = False
+            If dt.Rows(0)("出勤日金") = True Then chk出勤日金.Checked = True Else chk出勤日金.Checked = False
+            If dt.Rows(0)("出勤日土") = True Then chk出勤日土.Checked = True Else chk出勤日土.Checked = False
+            If dt.Rows(0)("出勤日日") = True Then chk出勤日日.Checked = True Else chk出勤日日.Checked = False
+            txt勤務時間帯開始.Text = dt.Rows(0)("勤務時間開始").ToString
+            txt勤務時間帯終了.Text = dt.Rows(0)("勤務時間終了").ToString
         End If
 
         '■画面表示の変更('Visual Basic')■
@@ -162,25 +162,25 @@ Partial Public Class 登録
             adapt.SelectCommand.Parameters.AddWithValue("@氏名", txt受給者氏名.Text)
             Dim dt As New System.Data.DataTable
             adapt.Fill(dt)
-            If dt(0)("利用日月") = True Then chk利用日月.Checked = True Else chk利用日月.Checked = False
-            If dt(0)("利用日火") = True Then chk利用日火.Checked = True Else chk利用日火.Checked = False
-            If dt(0)("利用日水") = True Then chk利用日水.Checked = True Else chk利用日水.Checked = False
-            If dt(0)("利用日木") = True Then chk利用日木.Checked = True Else chk利用日木.Checked = False
-            If dt(0)("利用日金") = True Then chk利用日金.Checked = True Else chk利用日金.Checked = False
-            If dt(0)("利用日土") = True Then chk利用日土.Checked = True Else chk利用日土.Checked = False
-            If dt(0)("利用日日") = True Then chk利用日日.Checked = True Else chk利用日日.Checked = False
+            If dt.Rows(0)("利用日月") = True Then chk利用日月.Checked = True Else chk利用日月.Checked = False
+            If dt.Rows(0)("利用日火") = True Then chk利用日火.Checked = True Else chk利用日火.Checked = False
+            If dt.Rows(0)("利用日水") = True Then chk利用日水.Checked = True Else chk利用日水.Checked = False
+            If dt.Rows(0)("利用日木") = True Then chk利用日木.Checked = True Else chk利用日木.Checked = False
+            If dt.Rows(0)("利用日金") = True Then chk利用日金.Checked = True Else chk利用日金.Checked = False
+            If dt.Rows(0)("利用日土") = True Then chk利用日土.Checked = True Else chk利用日土.Checked = False
+            If dt.Rows(0)("利用日日") = True Then chk利用日日.Checked = True Else chk利用日日.Checked = False
             ' The flag's text is converted to Boolean when used as the condition, so a "False"
             ' value leaves the button untouched. When every category flag is false, none is set
             ' here and the earlier selection stays on screen.
-            If dt(0)("被保険者類別第1号").ToString() Then rdo被保険者類別第1号.Checked = True
-            If dt(0)("被保険者類別第2号").ToString() Then rdo被保険者類別第2号.Checked = True
-            If dt(0)("被保険者類別第3号").ToString() Then rdo被保険者類別第3号.Checked = True
-            txt時間帯開始.Text = dt(0)("開始").ToString
-            txt時間帯終了.Text = dt(0)("終了").ToString
+            If dt.Rows(0)("被保険者類別第1号").ToString() Then rdo被保険者類別第1号.Checked = True
+            If dt.Rows(0)("被保険者類別第2号").ToString() Then rdo被保険者類別第2号.Checked = True
+            If dt.Rows(0)("被保険者類別第3号").ToString() Then rdo被保険者類別第3号.Checked = True
+            txt時間帯開始.Text = dt.Rows(0)("開始").ToString
+            txt時間帯終了.Text = dt.Rows(0)("終了").ToString
             ' Same conversion as the insurance category. Only a true flag sets a button, so a row
             ' with both gender flags false keeps the previous record's choice.
-            If dt(0)("性別男").ToString() Then rdo男.Checked = True
-            If dt(0)("性別女").ToString() Then rdo女.Checked = True
+            If dt.Rows(0)("性別男").ToString() Then rdo男.Checked = True
+            If dt.Rows(0)("性別女").ToString() Then rdo女.Checked = True
 
         End If
 
@@ -208,15 +208,15 @@ Partial Public Class 登録
             adapt.SelectCommand.Parameters.AddWithValue("@氏名", txt実施者氏名.Text)
             Dim dt As New System.Data.DataTable
             adapt.Fill(dt)
-            If dt(0)("出勤日月") = True Then chk出勤日月.Checked = True Else chk出勤日月.Checked = False
-            If dt(0)("出勤日火") = True Then chk出勤日火.Checked = True Else chk出勤日火.Checked = False
-            If dt(0)("出勤日水") = True Then chk出勤日水.Checked = True Else chk出勤日水.Checked = False
-            If dt(0)("出勤日木") = True Then chk出勤日木.Checked = True Else chk出勤日木.Checked = False
-            If dt(0)("出勤日金") = True Then chk出勤日金.Checked = True Else chk出勤日金.Checked = False
-            If dt(0)("出勤日土") = True Then chk出勤日土.Checked = True Else chk出勤日土.Checked = False
-            If dt(0)("出勤日日") = True Then chk出勤日日.Checked = True Else chk出勤日日.Checked = False
-            txt勤務時間帯開始.Text = dt(0)("勤務時間開始").ToString
-            txt勤務時間帯終了.Text = dt(0)("勤務時間終了").ToString
+            If dt.Rows(0)("出勤日月") = True Then chk出勤日月.Checked = True Else chk出勤日月.Checked = False
+            If dt.Rows(0)("出勤日火") = True Then chk出勤日火.Checked = True Else chk出勤日火.Checked = False
+            If dt.Rows(0)("出勤日水") = True Then chk出勤日水.Checked = True Else chk出勤日水.Checked = False
+            If dt.Rows(0)("出勤日木") = True Then chk出勤日木.Checked = True Else chk出勤日木.Checked = False
+            If dt.Rows(0)("出勤日金") = True Then chk出勤日金.Checked = True Else chk出勤日金.Checked = False
+            If dt.Rows(0)("出勤日土") = True Then chk出勤日土.Checked = True Else chk出勤日土.Checked = False
+            If dt.Rows(0)("出勤日日") = True Then chk出勤日日.Checked = True Else chk出勤日日.Checked = False
+            txt勤務時間帯開始.Text = dt.Rows(0)("勤務時間開始").ToString
+            txt勤務時間帯終了.Text = dt.Rows(0)("勤務時間終了").ToString
         End If
 
         '■画面表示の変更('Visual Basic')■
@@ -249,21 +249,21 @@ Partial Public Class 登録
             adapt.SelectCommand.Parameters.AddWithValue("@氏名", txt受給者氏名.Text)
             Dim dt As New System.Data.DataTable
             adapt.Fill(dt)
-            If dt(0)("利用日月") = True Then chk利用日月.Checked = True Else chk利用日月.Checked = False
-            If dt(0)("利用日火") = True Then chk利用日火.Checked = True Else chk利用日火.Checked = False
-            If dt(0)("利用日水") = True Then chk利用日水.Checked = True Else chk利用日水.Checked = False
-            If dt(0)("利用日木") = True Then chk利用日木.Checked = True Else chk利用日木.Checked = False
-            If dt(0)("利用日金") = True Then chk利用日金.Checked = True Else chk利用日金.Checked = False
-            If dt(0)("利用日土") = True Then chk利用日土.Checked = True Else chk利用日土.Checked = False
-            If dt(0)("利用日日") = True Then chk利用日日.Checked = True Else chk利用日日.Checked = False
-            If dt(0)("被保険者類別第1号").ToString() Then rdo被保険者類別第1号.Checked = True
-            If dt(0)("被保険者類別第2号").ToString() Then rdo被保険者類別第2号.Checked = True
-            If dt(0)("被保険者類別第3号").ToString() Then rdo被保険者類別第3号.Checked = True
-            txt時間帯開始.Text = dt(0)("開始").ToString
-            txt時間帯終了.Text = dt(0)("終了").ToString
+            If dt.Rows(0)("利用日月") = True Then chk利用日月.Checked = True Else chk利用日月.Checked = False
+            If dt.Rows(0)("利用日火") = True Then chk利用日火.Checked = True Else chk利用日火.Checked = False
+            If dt.Rows(0)("利用日水") = True Then chk利用日水.Checked = True Else chk利用日水.Checked = False
+            If dt.Rows(0)("利用日木") = True Then chk利用日木.Checked = True Else chk利用日木.Checked = False
+            If dt.Rows(0)("利用日金") = True Then chk利用日金.Checked = True Else chk利用日金.Checked = False
+            If dt.Rows(0)("利用日土") = True Then chk利用日土.Checked = True Else chk利用日土.Checked = False
+            If dt.Rows(0)("利用日日") = True Then chk利用日日.Checked = True Else chk利用日日.Checked = False
+            If dt.Rows(0)("被保険者類別第1号").ToString() Then rdo被保険者類別第1号.Checked = True
+            If dt.Rows(0)("被保険者類別第2号").ToString() Then rdo被保険者類別第2号.Checked = True
+            If dt.Rows(0)("被保険者類別第3号").ToString() Then rdo被保険者類別第3号.Checked = True
+            txt時間帯開始.Text = dt.Rows(0)("開始").ToString
+            txt時間帯終了.Text = dt.Rows(0)("終了").ToString
 
-            If dt(0)("性別男").ToString() Then rdo男.Checked = True
-            If dt(0)("性別女").ToString() Then rdo女.Checked = True
+            If dt.Rows(0)("性別男").ToString() Then rdo男.Checked = True
+            If dt.Rows(0)("性別女").ToString() Then rdo女.Checked = True
 
         End If
 

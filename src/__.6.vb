@@ -28,7 +28,7 @@ Partial Public Class 登録
 
             ' The field text is converted back to Boolean for this comparison. A Jet Yes/No value
             ' reads "True" or "False", but a null field gives "" and the conversion throws.
-            If DT(0)("出勤日月").ToString = True Then
+            If DT.Rows(0)("出勤日月").ToString = True Then
                 ' Only the first row with this name is used, and at least one row must match.
                 chk出勤日月.Checked = True
             Else
@@ -37,44 +37,44 @@ Partial Public Class 登録
                 chk出勤日月.Checked = False
             End If
 
-            If DT(0)("出勤日火").ToString = True Then
+            If DT.Rows(0)("出勤日火").ToString = True Then
                 chk出勤日火.Checked = True
             Else
                 chk出勤日火.Checked = False
             End If
 
-            If DT(0)("出勤日水").ToString = True Then
+            If DT.Rows(0)("出勤日水").ToString = True Then
                 chk出勤日水.Checked = True
             Else
                 chk出勤日水.Checked = False
             End If
 
-            If DT(0)("出勤日木").ToString = True Then
+            If DT.Rows(0)("出勤日木").ToString = True Then
                 chk出勤日木.Checked = True
             Else
                 chk出勤日木.Checked = False
             End If
 
-            If DT(0)("出勤日金").ToString = True Then
+            If DT.Rows(0)("出勤日金").ToString = True Then
                 chk出勤日金.Checked = True
             Else
                 chk出勤日金.Checked = False
             End If
 
-            If DT(0)("出勤日土").ToString = True Then
+            If DT.Rows(0)("出勤日土").ToString = True Then
                 chk出勤日土.Checked = True
             Else
                 chk出勤日土.Checked = False
             End If
 
-            If DT(0)("出勤日日").ToString = True Then
+            If DT.Rows(0)("出勤日日").ToString = True Then
                 chk出勤日日.Checked = True
             Else
                 chk出勤日日.Checked = False
             End If
 
-            txt勤務時間帯開始.Text = DT(0)("勤務時間開始").ToString
-            txt勤務時間帯終了.Text = DT(0)("勤務時間終了").ToString
+            txt勤務時間帯開始.Text = DT.Rows(0)("勤務時間開始").ToString
+            txt勤務時間帯終了.Text = DT.Rows(0)("勤務時間終了").ToString
 
         End If
 
@@ -116,43 +116,43 @@ Partial Public Class 登録
 
             ada3.Fill(DT3)
 
-            If DT3(0)("利用日月").ToString = True Then
+            If DT3.Rows(0)("利用日月").ToString = True Then
                 chk利用日月.Checked = True
             Else
                 chk利用日月.Checked = False
             End If
 
-            If DT3(0)("利用日火").ToString = True Then
+            If DT3.Rows(0)("利用日火").ToString = True Then
                 chk利用日火.Checked = True
             Else
                 chk利用日火.Checked = False
             End If
 
-            If DT3(0)("利用日水").ToString = True Then
+            If DT3.Rows(0)("利用日水").ToString = True Then
                 chk利用日水.Checked = True
             Else
                 chk利用日水.Checked = False
             End If
 
-            If DT3(0)("利用日木").ToString = True Then
+            If DT3.Rows(0)("利用日木").ToString = True Then
                 chk利用日木.Checked = True
             Else
                 chk利用日木.Checked = False
             End If
 
-            If DT3(0)("利用日金").ToString = True Then
+            If DT3.Rows(0)("利用日金").ToString = True Then
                 chk利用日金.Checked = True
             Else
                 chk利用日金.Checked = False
             End If
 
-            If DT3(0)("利用日土").ToString = True Then
+            If DT3.Rows(0)("利用日土").ToString = True Then
                 chk利用日土.Checked = True
             Else
                 chk利用日土.Checked = False
             End If
 
-            If DT3(0)("利用日日").ToString = True Then
+            If DT3.Rows(0)("利用日日").ToString = True Then
                 chk利用日日.Checked = True
             Else
                 chk利用日日.Checked = False
@@ -160,27 +160,27 @@ Partial Public Class 登録
 
             ' The three category buttons are only ever switched on. If all three fields are false,
             ' whichever button was already checked stays checked.
-            If DT3(0)("被保険者類別第1号").ToString = True Then
+            If DT3.Rows(0)("被保険者類別第1号").ToString = True Then
                 rdo被保険者類別第1号.Checked = True
             End If
 
-            If DT3(0)("被保険者類別第2号").ToString = True Then
+            If DT3.Rows(0)("被保険者類別第2号").ToString = True Then
                 rdo被保険者類別第2号.Checked = True
             End If
 
-            If DT3(0)("被保険者類別第3号").ToString = True Then
+            If DT3.Rows(0)("被保険者類別第3号").ToString = True Then
                 rdo被保険者類別第3号.Checked = True
             End If
 
-            txt時間帯開始.Text = DT3(0)("開始").ToString
-            txt時間帯終了.Text = DT3(0)("終了").ToString
+            txt時間帯開始.Text = DT3.Rows(0)("開始").ToString
+            txt時間帯終了.Text = DT3.Rows(0)("終了").ToString
 
             ' Gender works the same way: a record with neither flag keeps the earlier selection.
-            If DT3(0)("性別男").ToString = True Then
+            If DT3.Rows(0)("性別男").ToString = True Then
                 rdo男.Checked = True
             End If
 
-            If DT3(0)("性別女").ToString = True Then
+            If DT3.Rows(0)("性別女").ToString = True Then
                 rdo女.Checked = True
             End If
         End If
@@ -209,36 +209,36 @@ Partial Public Class 登録
 
             ADA.Fill(DT)
 
-            If DT(0)("出勤日月").ToString = True Then
+            If DT.Rows(0)("出勤日月").ToString = True Then
                 chk出勤日月.Checked = True
             End If
 
-            If DT(0)("出勤日火").ToString = True Then
+            If DT.Rows(0)("出勤日火").ToString = True Then
                 chk出勤日火.Checked = True
             End If
 
-            If DT(0)("出勤日水").ToString = True Then
+            If DT.Rows(0)("出勤日水").ToString = True Then
                 chk出勤日水.Checked = True
             End If
 
-            If DT(0)("出勤日木").ToString = True Then
+            If DT.Rows(0)("出勤日木").ToString = True Then
                 chk出勤日木.Checked = True
             End If
 
-            If DT(0)("出勤日金").ToString = True Then
+            If DT.Rows(0)("出勤日金").ToString = True Then
                 chk出勤日金.Checked = True
             End If
 
-            If DT(0)("出勤日土").ToString = True Then
+            If DT.Rows(0)("出勤日土").ToString = True Then
                 chk出勤日土.Checked = True
             End If
 
-            If DT(0)("出勤日日").ToString = True Then
+            If DT.Rows(0)("出勤日日").ToString = True Then
                 chk出勤日日.Checked = True
             End If
 
-            txt勤務時間帯開始.Text = DT(0)("勤務時間開始").ToString
-            txt勤務時間帯終了.Text = DT(0)("勤務時間終了").ToString
+            txt勤務時間帯開始.Text = DT.Rows(0)("勤務時間開始").ToString
+            txt勤務時間帯終了.Text = DT.Rows(0)("勤務時間終了").ToString
 
         End If
 
@@ -276,68 +276,68 @@ Partial Public Class 登録
 
             ' Here the field is compared directly rather than through ToString. A null value still
             ' cannot be converted to Boolean.
-            If DT3(0)("利用日月") = True Then
+            If DT3.Rows(0)("利用日月") = True Then
                 chk利用日月.Checked = True
             Else
                 chk利用日月.Checked = False
             End If
 
-            If DT3(0)("利用日火") = True Then
+            If DT3.Rows(0)("利用日火") = True Then
                 chk利用日火.Checked = True
             Else
                 chk利用日火.Checked = False
             End If
 
-            If DT3(0)("利用日水") = True Then
+            If DT3.Rows(0)("利用日水") = True Then
                 chk利用日水.Checked = True
             Else
                 chk利用日水.Checked = False
             End If
 
-            If DT3(0)("利用日木") = True Then
+            If DT3.Rows(0)("利用日木") = True Then
                 chk利用日木.Checked = True
             Else
                 chk利用日木.Checked = False
             End If
 
-            If DT3(0)("利用日金") = True Then
+            If DT3.Rows(0)("利用日金") = True Then
                 chk利用日金.Checked = True
             Else
                 chk利用日金.Checked = False
             End If
 
-            If DT3(0)("利用日土") = True Then
+            If DT3.Rows(0)("利用日土") = True Then
                 chk利用日土.Checked = True
             Else
                 chk利用日土.Checked = False
             End If
 
-            If DT3(0)("利用日日") = True Then
+            If DT3.Rows(0)("利用日日") = True Then
                 chk利用日日.Checked = True
             Else
                 chk利用日日.Checked = False
             End If
 
-            If DT3(0)("被保険者類別第1号").ToString = True Then
+            If DT3.Rows(0)("被保険者類別第1号").ToString = True Then
                 rdo被保険者類別第1号.Checked = True
             End If
 
-            If DT3(0)("被保険者類別第2号").ToString = True Then
+            If DT3.Rows(0)("被保険者類別第2号").ToString = True Then
                 rdo被保険者類別第2号.Checked = True
             End If
 
-            If DT3(0)("被保険者類別第3号").ToString = True Then
+            If DT3.Rows(0)("被保険者類別第3号").ToString = True Then
                 rdo被保険者類別第3号.Checked = True
             End If
 
-            txt時間帯開始.Text = DT3(0)("開始").ToString
-            txt時間帯終了.Text = DT3(0)("終了").ToString
+            txt時間帯開始.Text = DT3.Rows(0)("開始").ToString
+            txt時間帯終了.Text = DT3.Rows(0)("終了").ToString
 
-            If DT3(0)("性別男").ToString = True Then
+            If DT3.Rows(0)("性別男").ToString = True Then
                 rdo男.Checked = True
             End If
 
-            If DT3(0)("性別女").ToString = True Then
+            If DT3.Rows(0)("性別女").ToString = True Then
                 rdo女.Checked = True
             End If
         End If

@@ -105,43 +105,43 @@ Partial Public Class 登録
             If dt_tobu.Rows.Count > 0 Then
                 ' CBool is given the field's text, so each day column must hold a value that reads
                 ' as True or False.
-                If CBool(dt_tobu(0).Item("出勤日月").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("出勤日月").ToString()) Then
                     chk出勤日月.Checked = True
                 Else
                     chk出勤日月.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("出勤日火").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("出勤日火").ToString()) Then
                     chk出勤日火.Checked = True
                 Else
                     chk出勤日火.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("出勤日水").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("出勤日水").ToString()) Then
                     chk出勤日水.Checked = True
                 Else
                     chk出勤日水.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("出勤日木").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("出勤日木").ToString()) Then
                     chk出勤日木.Checked = True
                 Else
                     chk出勤日木.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("出勤日金").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("出勤日金").ToString()) Then
                     chk出勤日金.Checked = True
                 Else
                     chk出勤日金.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("出勤日土").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("出勤日土").ToString()) Then
                     chk出勤日土.Checked = True
                 Else
                     chk出勤日土.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("出勤日日").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("出勤日日").ToString()) Then
                     chk出勤日日.Checked = True
                 Else
                     chk出勤日日.Checked = False
                 End If
-                txt勤務時間帯開始.Text = dt_tobu(0).Item("勤務時間開始").ToString()
-                txt勤務時間帯終了.Text = dt_tobu(0).Item("勤務時間終了").ToString()
+                txt勤務時間帯開始.Text = dt_tobu.Rows(0).Item("勤務時間開始").ToString()
+                txt勤務時間帯終了.Text = dt_tobu.Rows(0).Item("勤務時間終了").ToString()
             End If
         End If
         ' Tab 2 handles recipients: it loads the requester list, the service codes for the current
@@ -193,45 +193,45 @@ Partial Public Class 登録
             ' When no recipient matches the name, the day boxes and time fields keep their
             ' previous values.
             If dt_tobu.Rows.Count > 0 Then
-                If CBool(dt_tobu(0).Item("利用日月").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("利用日月").ToString()) Then
                     chk利用日月.Checked = True
                 Else
                     chk利用日月.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("利用日火").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("利用日火").ToString()) Then
                     chk利用日火.Checked = True
                 Else
                     chk利用日火.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("利用日水").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("利用日水").ToString()) Then
                     chk利用日水.Checked = True
                 Else
                     chk利用日水.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("利用日木").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("利用日木").ToString()) Then
                     chk利用日木.Checked = True
                 Else
                     chk利用日木.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("利用日金").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("利用日金").ToString()) Then
                     chk利用日金.Checked = True
                 Else
                     chk利用日金.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("利用日土").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("利用日土").ToString()) Then
                     chk利用日土.Checked = True
                 Else
                     chk利用日土.Checked = False
                 End If
-                If CBool(dt_tobu(0).Item("利用日日").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("利用日日").ToString()) Then
                     chk利用日日.Checked = True
                 Else
                     chk利用日日.Checked = False
                 End If
                 ' The recipient table names its time columns 開始 and 終了, unlike the staff table's
                 ' 勤務時間開始 and 勤務時間終了.
-                txt時間帯開始.Text = dt_tobu(0).Item("開始").ToString()
-                txt時間帯終了.Text = dt_tobu(0).Item("終了").ToString()
+                txt時間帯開始.Text = dt_tobu.Rows(0).Item("開始").ToString()
+                txt時間帯終了.Text = dt_tobu.Rows(0).Item("終了").ToString()
             Else
                 ' This copies the month for a new recipient, one with no row matching the name,
                 ' because the event above does not carry a programmatic change across.
@@ -240,21 +240,21 @@ Partial Public Class 登録
             ' Each radio button is only ever set to checked. A False column leaves the button as
             ' it was, so a previous recipient's choice can remain when no column is True.
             If dt_tobu.Rows.Count > 0 Then
-                If CBool(dt_tobu(0).Item("被保険者類別第1号").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("被保険者類別第1号").ToString()) Then
                     rdo被保険者類別第1号.Checked = True
                 End If
-                If CBool(dt_tobu(0).Item("被保険者類別第2号").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("被保険者類別第2号").ToString()) Then
                     rdo被保険者類別第2号.Checked = True
                 End If
-                If CBool(dt_tobu(0).Item("被保険者類別第3号").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("被保険者類別第3号").ToString()) Then
                     rdo被保険者類別第3号.Checked = True
                 End If
-                txt受給者生年月日.Text = dt_tobu(0).Item("生年月日").ToString()
-                txt利用者年齢.Text = dt_tobu(0).Item("年齢").ToString()
-                If CBool(dt_tobu(0).Item("性別男").ToString()) Then
+                txt受給者生年月日.Text = dt_tobu.Rows(0).Item("生年月日").ToString()
+                txt利用者年齢.Text = dt_tobu.Rows(0).Item("年齢").ToString()
+                If CBool(dt_tobu.Rows(0).Item("性別男").ToString()) Then
                     rdo男.Checked = True
                 End If
-                If CBool(dt_tobu(0).Item("性別女").ToString()) Then
+                If CBool(dt_tobu.Rows(0).Item("性別女").ToString()) Then
                     rdo女.Checked = True
                 End If
             End If

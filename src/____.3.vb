@@ -325,25 +325,25 @@ Partial Public Class 担当割当
         ' cbo曜日1 holds the same day as cbo曜日0 here. If it matches none of these days, txtURL keeps
         ' its designer text.
         If cbo曜日1.Text = "月" Then
-            txtURL.Text = t(0)("URL月")
+            txtURL.Text = t.Rows(0)("URL月")
         End If
         If cbo曜日1.Text = "火" Then
-            txtURL.Text = t(0)("URL火")
+            txtURL.Text = t.Rows(0)("URL火")
         End If
         If cbo曜日1.Text = "水" Then
-            txtURL.Text = t(0)("URL水")
+            txtURL.Text = t.Rows(0)("URL水")
         End If
         If cbo曜日1.Text = "木" Then
-            txtURL.Text = t(0)("URL木")
+            txtURL.Text = t.Rows(0)("URL木")
         End If
         If cbo曜日1.Text = "金" Then
-            txtURL.Text = t(0)("URL金")
+            txtURL.Text = t.Rows(0)("URL金")
         End If
         If cbo曜日1.Text = "土" Then
-            txtURL.Text = t(0)("URL土")
+            txtURL.Text = t.Rows(0)("URL土")
         End If
         If cbo曜日1.Text = "日" Then
-            txtURL.Text = t(0)("URL日")
+            txtURL.Text = t.Rows(0)("URL日")
         End If
 
         HelpProvider1.HelpNamespace = "C:\わりあてーる体験版\わりあてーるヘルプ.chm"

@@ -89,7 +89,7 @@ Partial Public Class 担当割当
                                 ' Format "t" is the current culture's short time pattern. The
                                 ' start time comes from the first client's column 2 and the end
                                 ' time from the last client's column 3.
-                                MessageBox.Show(cboサービス実施者.Text & "さんは、月曜日は" & t月DataTable11(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
+                                MessageBox.Show(cboサービス実施者.Text & "さんは、月曜日は" & t月DataTable11.Rows(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
                                 & "介護する最初の人は、" & サービス受給者DataGridView.Rows(t月始Index).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(t月始Index).Cells(2).Value, "t") & "に開始し、" & vbNewLine _
                                 & "最後の人は、" & サービス受給者DataGridView.Rows(i2).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(i2).Cells(3).Value, "t") & "に終了します", "就業状況", MessageBoxButtons.OK)
                                 ' Stops after the first match, so only one summary box is shown.
@@ -125,7 +125,7 @@ Partial Public Class 担当割当
                         For i2 As Integer = サービス受給者DataGridView.Rows.Count - 1 To 0 Step -1
 
                             If サービス受給者DataGridView.Rows(i2).Cells(4).Value = cboサービス実施者.Text Then
-                                MessageBox.Show(cboサービス実施者.Text & "さんは、火曜日は" & t火DataTable11(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
+                                MessageBox.Show(cboサービス実施者.Text & "さんは、火曜日は" & t火DataTable11.Rows(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
                                 & "介護する最初の人は、" & サービス受給者DataGridView.Rows(t火始Index).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(t火始Index).Cells(2).Value, "t") & "に開始し、" & vbNewLine _
                                 & "最後の人は、" & サービス受給者DataGridView.Rows(i2).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(i2).Cells(3).Value, "t") & "に終了します", "就業状況", MessageBoxButtons.OK)
                                 Exit For
@@ -160,7 +160,7 @@ Partial Public Class 担当割当
                         For i2 As Integer = サービス受給者DataGridView.Rows.Count - 1 To 0 Step -1
 
                             If サービス受給者DataGridView.Rows(i2).Cells(4).Value = cboサービス実施者.Text Then
-                                MessageBox.Show(cboサービス実施者.Text & "さんは、水曜日は" & t水DataTable11(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
+                                MessageBox.Show(cboサービス実施者.Text & "さんは、水曜日は" & t水DataTable11.Rows(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
                                 & "介護する最初の人は、" & サービス受給者DataGridView.Rows(t水始Index).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(t水始Index).Cells(2).Value, "t") & "に開始し、" & vbNewLine _
                                 & "最後の人は、" & サービス受給者DataGridView.Rows(i2).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(i2).Cells(3).Value, "t") & "に終了します", "就業状況", MessageBoxButtons.OK)
                                 Exit For
@@ -195,7 +195,7 @@ Partial Public Class 担当割当
                         For i2 As Integer = サービス受給者DataGridView.Rows.Count - 1 To 0 Step -1
 
                             If サービス受給者DataGridView.Rows(i2).Cells(4).Value = cboサービス実施者.Text Then
-                                MessageBox.Show(cboサービス実施者.Text & "さんは、木曜日は" & t木DataTable11(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
+                                MessageBox.Show(cboサービス実施者.Text & "さんは、木曜日は" & t木DataTable11.Rows(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
                                 & "介護する最初の人は、" & サービス受給者DataGridView.Rows(t木始Index).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(t木始Index).Cells(2).Value, "t") & "に開始し、" & vbNewLine _
                                 & "最後の人は、" & サービス受給者DataGridView.Rows(i2).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(i2).Cells(3).Value, "t") & "に終了します", "就業状況", MessageBoxButtons.OK)
                                 Exit For
@@ -230,7 +230,7 @@ Partial Public Class 担当割当
                         For i2 As Integer = サービス受給者DataGridView.Rows.Count - 1 To 0 Step -1
 
                             If サービス受給者DataGridView.Rows(i2).Cells(4).Value = cboサービス実施者.Text Then
-                                MessageBox.Show(cboサービス実施者.Text & "さんは、金曜日は" & t金DataTable11(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
+                                MessageBox.Show(cboサービス実施者.Text & "さんは、金曜日は" & t金DataTable11.Rows(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
                                 & "介護する最初の人は、" & サービス受給者DataGridView.Rows(t金始Index).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(t金始Index).Cells(2).Value, "t") & "に開始し、" & vbNewLine _
                                 & "最後の人は、" & サービス受給者DataGridView.Rows(i2).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(i2).Cells(3).Value, "t") & "に終了します", "就業状況", MessageBoxButtons.OK)
                                 Exit For
@@ -265,7 +265,7 @@ Partial Public Class 担当割当
                         For i2 As Integer = サービス受給者DataGridView.Rows.Count - 1 To 0 Step -1
 
                             If サービス受給者DataGridView.Rows(i2).Cells(4).Value = cboサービス実施者.Text Then
-                                MessageBox.Show(cboサービス実施者.Text & "さんは、土曜日は" & t土DataTable11(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
+                                MessageBox.Show(cboサービス実施者.Text & "さんは、土曜日は" & t土DataTable11.Rows(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
                                 & "介護する最初の人は、" & サービス受給者DataGridView.Rows(t土始Index).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(t土始Index).Cells(2).Value, "t") & "に開始し、" & vbNewLine _
                                 & "最後の人は、" & サービス受給者DataGridView.Rows(i2).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(i2).Cells(3).Value, "t") & "に終了します", "就業状況", MessageBoxButtons.OK)
                                 Exit For
@@ -301,7 +301,7 @@ Partial Public Class 担当割当
                         For i2 As Integer = サービス受給者DataGridView.Rows.Count - 1 To 0 Step -1
 
                             If サービス受給者DataGridView.Rows(i2).Cells(4).Value = cboサービス実施者.Text Then
-                                MessageBox.Show(cboサービス実施者.Text & "さんは、日曜日は" & t日DataTable11(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
+                                MessageBox.Show(cboサービス実施者.Text & "さんは、日曜日は" & t日DataTable11.Rows(0)("介護スタッフのカウント").ToString & "人を担当し、" & vbNewLine _
                                 & "介護する最初の人は、" & サービス受給者DataGridView.Rows(t日始Index).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(t日始Index).Cells(2).Value, "t") & "に開始し、" & vbNewLine _
                                 & "最後の人は、" & サービス受給者DataGridView.Rows(i2).Cells(0).Value & "さんで" & Format(サービス受給者DataGridView.Rows(i2).Cells(3).Value, "t") & "に終了します", "就業状況", MessageBoxButtons.OK)
                                 Exit For

@@ -44,7 +44,7 @@ Partial Public Class 担当割当
                 ' index 0 throws.
                 cbo介護スタッフ.SelectedIndex = 0 'コンボボックス内の初期選択
                 'URLの表示
-                Me.txtURL.Text = dataTable0((0)).Item("URL月")
+                Me.txtURL.Text = dataTable0.Rows((0)).Item("URL月")
                 'NULL値なら説明テキストとテキストボックス表示、値が入っていれば非表示とする
                 If Me.txtURL.Text <> "" Then
                     ' When a URL is stored, Button1 keeps whatever enabled state it already had.
@@ -71,7 +71,7 @@ Partial Public Class 担当割当
                 Next
                 cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
-                Me.txtURL.Text = dataTable0((0)).Item("URL火")
+                Me.txtURL.Text = dataTable0.Rows((0)).Item("URL火")
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
@@ -92,7 +92,7 @@ Partial Public Class 担当割当
                 Next
                 cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
-                Me.txtURL.Text = dataTable0((0)).Item("URL水")
+                Me.txtURL.Text = dataTable0.Rows((0)).Item("URL水")
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
@@ -113,7 +113,7 @@ Partial Public Class 担当割当
                 Next
                 cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
-                Me.txtURL.Text = dataTable0((0)).Item("URL木")
+                Me.txtURL.Text = dataTable0.Rows((0)).Item("URL木")
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
@@ -134,7 +134,7 @@ Partial Public Class 担当割当
                 Next
                 cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
-                Me.txtURL.Text = dataTable0((0)).Item("URL金")
+                Me.txtURL.Text = dataTable0.Rows((0)).Item("URL金")
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
@@ -155,7 +155,7 @@ Partial Public Class 担当割当
                 Next
                 cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
-                Me.txtURL.Text = dataTable0((0)).Item("URL土")
+                Me.txtURL.Text = dataTable0.Rows((0)).Item("URL土")
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
@@ -176,7 +176,7 @@ Partial Public Class 担当割当
                 Next
                 cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
-                Me.txtURL.Text = dataTable0((0)).Item("URL日")
+                Me.txtURL.Text = dataTable0.Rows((0)).Item("URL日")
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
@@ -376,25 +376,25 @@ Partial Public Class 担当割当
         Try
             'タスクバーからIEを起動
             If cbo曜日1.Text = "月" Then
-                System.Diagnostics.Process.Start(dataTable0((0)).Item("URL月").ToString) '月
+                System.Diagnostics.Process.Start(dataTable0.Rows((0)).Item("URL月").ToString) '月
             End If
             If cbo曜日1.Text = "火" Then
-                System.Diagnostics.Process.Start(dataTable0((0)).Item("URL火").ToString) '火
+                System.Diagnostics.Process.Start(dataTable0.Rows((0)).Item("URL火").ToString) '火
             End If
             If cbo曜日1.Text = "水" Then
-                System.Diagnostics.Process.Start(dataTable0((0)).Item("URL水").ToString) '水
+                System.Diagnostics.Process.Start(dataTable0.Rows((0)).Item("URL水").ToString) '水
             End If
             If cbo曜日1.Text = "木" Then
-                System.Diagnostics.Process.Start(dataTable0((0)).Item("URL木").ToString) '木
+                System.Diagnostics.Process.Start(dataTable0.Rows((0)).Item("URL木").ToString) '木
             End If
             If cbo曜日1.Text = "金" Then
-                System.Diagnostics.Process.Start(dataTable0((0)).Item("URL金").ToString) '金
+                System.Diagnostics.Process.Start(dataTable0.Rows((0)).Item("URL金").ToString) '金
             End If
             If cbo曜日1.Text = "土" Then
-                System.Diagnostics.Process.Start(dataTable0((0)).Item("URL土").ToString) '土
+                System.Diagnostics.Process.Start(dataTable0.Rows((0)).Item("URL土").ToString) '土
             End If
             If cbo曜日1.Text = "日" Then
-                System.Diagnostics.Process.Start(dataTable0((0)).Item("URL日").ToString) '日
+                System.Diagnostics.Process.Start(dataTable0.Rows((0)).Item("URL日").ToString) '日
             End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)

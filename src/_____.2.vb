@@ -81,7 +81,7 @@ Partial Module 帳票作成
 			For kai = 0 To dt.Rows.Count - 1
 
 				'28日のセルの非表示（1行目）
-				If Right(dt5(0)(0), 2) = 28 Then
+				If Right(dt5.Rows(0)(0), 2) = 28 Then
 					.Cells(23, 32) = ""
 					.Cells(23, 33) = ""
 					.Cells(23, 34) = ""
@@ -91,7 +91,7 @@ Partial Module 帳票作成
 				End If
 
 				'29日のセルの非表示（1行目）
-				If Right(dt5(0)(0), 2) = 29 Then
+				If Right(dt5.Rows(0)(0), 2) = 29 Then
 					.Cells(23, 33) = ""
 					.Cells(23, 34) = ""
 					.Cells(24 + 57 * kai, 33) = ""
@@ -99,7 +99,7 @@ Partial Module 帳票作成
 				End If
 
 				'30日のセルの非表示（1行目）
-				If Right(dt5(0)(0), 2) = 30 Then
+				If Right(dt5.Rows(0)(0), 2) = 30 Then
 					.Cells(23, 35) = ""
 					.Cells(24 + 57 * kai, 35) = ""
 				End If
