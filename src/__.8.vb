@@ -17,7 +17,7 @@ Partial Public Class 登録
         ' The era letter is compared case-sensitively, so only an uppercase M, T or S is handled.
         ' Any other first character, or an empty box, leaves the age field unchanged. The first
         ' character can match only one of the three checks.
-        If Left(txt受給者生年月日.Text, 1) = "M" Then '明治生まれの場合
+        If Microsoft.VisualBasic.Strings.Left(txt受給者生年月日.Text, 1) = "M" Then '明治生まれの場合
 
             ' The layout is era letter, year, slash, month, slash, day. A slash at position 3
             ' means a one-digit year, so the month starts at position 4. A one-digit month is
@@ -30,7 +30,7 @@ Partial Public Class 登録
                 If Mid(txt受給者生年月日.Text, 5, 1) = "/" Then
 
                     '1桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1867 & "/0" & Mid(txt受給者生年月日.Text, 4, 1) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1867 & "/0" & Mid(txt受給者生年月日.Text, 4, 1) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 4, 1)) Then
@@ -49,7 +49,7 @@ Partial Public Class 登録
 
                 Else
                     '2桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1867 & "/" & Mid(txt受給者生年月日.Text, 4, 2) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1867 & "/" & Mid(txt受給者生年月日.Text, 4, 2) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 4, 2)) Then
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
@@ -71,7 +71,7 @@ Partial Public Class 登録
                 If Mid(txt受給者生年月日.Text, 6, 1) = "/" Then
 
                     '1桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1867 & "/0" & Mid(txt受給者生年月日.Text, 5, 1) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1867 & "/0" & Mid(txt受給者生年月日.Text, 5, 1) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 5, 1)) Then
@@ -87,7 +87,7 @@ Partial Public Class 登録
 
                 Else
                     '2桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1867 & "/" & Mid(txt受給者生年月日.Text, 5, 2) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1867 & "/" & Mid(txt受給者生年月日.Text, 5, 2) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 5, 2)) Then
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
@@ -108,14 +108,14 @@ Partial Public Class 登録
 
 
         ' Taisho 1 is 1912, hence the offset 1911: T10/12/25 becomes 1921/12/25.
-        If Left(txt受給者生年月日.Text, 1) = "T" Then '大正生まれの場合
+        If Microsoft.VisualBasic.Strings.Left(txt受給者生年月日.Text, 1) = "T" Then '大正生まれの場合
 
             If Mid(txt受給者生年月日.Text, 3, 1) = "/" Then
 
                 If Mid(txt受給者生年月日.Text, 5, 1) = "/" Then
 
                     '1桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1911 & "/0" & Mid(txt受給者生年月日.Text, 4, 1) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1911 & "/0" & Mid(txt受給者生年月日.Text, 4, 1) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 4, 1)) Then
@@ -131,7 +131,7 @@ Partial Public Class 登録
 
                 Else
                     '2桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1911 & "/" & Mid(txt受給者生年月日.Text, 4, 2) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1911 & "/" & Mid(txt受給者生年月日.Text, 4, 2) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 4, 2)) Then
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
@@ -150,7 +150,7 @@ Partial Public Class 登録
                 If Mid(txt受給者生年月日.Text, 6, 1) = "/" Then
 
                     '1桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1911 & "/0" & Mid(txt受給者生年月日.Text, 5, 1) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1911 & "/0" & Mid(txt受給者生年月日.Text, 5, 1) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 5, 1)) Then
@@ -166,7 +166,7 @@ Partial Public Class 登録
 
                 Else
                     '2桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1911 & "/" & Mid(txt受給者生年月日.Text, 5, 2) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1911 & "/" & Mid(txt受給者生年月日.Text, 5, 2) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 5, 2)) Then
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
@@ -186,14 +186,14 @@ Partial Public Class 登録
         End If
 
         ' Showa 1 is 1926, hence the offset 1925: S45/11/23 becomes 1970/11/23.
-        If Left(txt受給者生年月日.Text, 1) = "S" Then '昭和生まれの場合
+        If Microsoft.VisualBasic.Strings.Left(txt受給者生年月日.Text, 1) = "S" Then '昭和生まれの場合
 
             If Mid(txt受給者生年月日.Text, 3, 1) = "/" Then
 
                 If Mid(txt受給者生年月日.Text, 5, 1) = "/" Then
 
                     '1桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1925 & "/0" & Mid(txt受給者生年月日.Text, 4, 1) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1925 & "/0" & Mid(txt受給者生年月日.Text, 4, 1) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 4, 1)) Then
@@ -209,7 +209,7 @@ Partial Public Class 登録
 
                 Else
                     '2桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1925 & "/" & Mid(txt受給者生年月日.Text, 4, 2) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 1) + 1925 & "/" & Mid(txt受給者生年月日.Text, 4, 2) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 4, 2)) Then
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
@@ -228,7 +228,7 @@ Partial Public Class 登録
                 If Mid(txt受給者生年月日.Text, 6, 1) = "/" Then
 
                     '1桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1925 & "/0" & Mid(txt受給者生年月日.Text, 5, 1) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1925 & "/0" & Mid(txt受給者生年月日.Text, 5, 1) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 5, 1)) Then
@@ -244,7 +244,7 @@ Partial Public Class 登録
 
                 Else
                     '2桁月
-                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1925 & "/" & Mid(txt受給者生年月日.Text, 5, 2) & "/" & Right(txt受給者生年月日.Text, 2))
+                    county = CDate(Mid(txt受給者生年月日.Text, 2, 2) + 1925 & "/" & Mid(txt受給者生年月日.Text, 5, 2) & "/" & Microsoft.VisualBasic.Strings.Right(txt受給者生年月日.Text, 2))
 
                     If Month(Now) < Val(Mid(txt受給者生年月日.Text, 5, 2)) Then
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
