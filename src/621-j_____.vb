@@ -3,6 +3,7 @@ Imports System.Data.OleDb
 Imports Microsoft.Office.Core
 Imports Excel = Microsoft.Office.Interop.Excel
 Partial Module 帳票作成
+    Private N, N1, N2, N3, N4, N5, N6, N7 As Integer
 
     ''' <summary>
     ''' Builds the weekly shift sheet for the month shown in 担当割当.cbo実施年月1. It writes names and
