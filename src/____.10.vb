@@ -173,7 +173,7 @@ Partial Public Class 担当割当
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         訪問先地図.Show()
     End Sub
 End Class

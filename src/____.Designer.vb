@@ -1,5 +1,21 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class 担当割当
     Inherits System.Windows.Forms.Form
+
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナーで必要です。
+    Private components As System.ComponentModel.IContainer
 
     'メモ: 以下のプロシージャは Windows フォーム デザイナーで必要です。
     'Windows フォーム デザイナーを使用して変更できます。  
@@ -44,6 +60,7 @@ Partial Class 担当割当
         Me.Panel10 = New System.Windows.Forms.Panel()
         Me.txtURL = New System.Windows.Forms.TextBox()
         Me.Button1 = New System.Windows.Forms.Button()
+        Me.Button2 = New System.Windows.Forms.Button()
         Me.DataGridView1 = New System.Windows.Forms.DataGridView()
         Me.txt介護終了 = New System.Windows.Forms.MaskedTextBox()
         Me.txt介護開始 = New System.Windows.Forms.MaskedTextBox()
@@ -381,6 +398,7 @@ Partial Class 担当割当
         Me.tb介護スタッフ別.Controls.Add(Me.Panel10)
         Me.tb介護スタッフ別.Controls.Add(Me.txtURL)
         Me.tb介護スタッフ別.Controls.Add(Me.Button1)
+        Me.tb介護スタッフ別.Controls.Add(Me.Button2)
         Me.tb介護スタッフ別.Controls.Add(Me.DataGridView1)
         Me.tb介護スタッフ別.Controls.Add(Me.txt介護終了)
         Me.tb介護スタッフ別.Controls.Add(Me.txt介護開始)
@@ -502,6 +520,15 @@ Partial Class 担当割当
         Me.Button1.TabIndex = 54
         Me.Button1.Text = "地図表示"
         Me.Button1.UseVisualStyleBackColor = True
+        '
+        'Button2
+        '
+        Me.Button2.Location = New System.Drawing.Point(622, 406)
+        Me.Button2.Name = "Button2"
+        Me.Button2.Size = New System.Drawing.Size(82, 27)
+        Me.Button2.TabIndex = 56
+        Me.Button2.Text = "訪問先地図"
+        Me.Button2.UseVisualStyleBackColor = True
         '
         'DataGridView1
         '
@@ -825,4 +852,47 @@ Partial Class 担当割当
         Me.PerformLayout()
 
     End Sub
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents tb利用者別 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents btn就業チェック As System.Windows.Forms.Button
+    Friend WithEvents btn自動割当 As System.Windows.Forms.Button
+    Friend WithEvents btn手動割当 As System.Windows.Forms.Button
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents tb介護スタッフ別 As System.Windows.Forms.TabPage
+    Friend WithEvents Panel9 As System.Windows.Forms.Panel
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents Button10 As System.Windows.Forms.Button
+    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents Button8 As System.Windows.Forms.Button
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
+    Friend WithEvents btn閉じる As System.Windows.Forms.Button
+    Friend WithEvents btn戻る As System.Windows.Forms.Button
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents Panel7 As System.Windows.Forms.Panel
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents Panel8 As System.Windows.Forms.Panel
+    Friend WithEvents Button2 As System.Windows.Forms.Button
 End Class
