@@ -244,4 +244,8 @@ Partial Class 登録
         txt級地区分.Text = ""
     End Sub
 
+    Private Sub txt所在地_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt所在地.TextChanged
+        If txt所在地.Focused Then txt級地区分.Text = ""
+    End Sub
+
 End Class

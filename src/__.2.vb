@@ -6,7 +6,7 @@ Partial Public Class 登録
     ''' Fills the four bound tables first, then reads the registration and staff rows again over a
     ''' separate OLE DB connection to set up the mail fields and workday boxes.
     ''' </summary>
-    Private Sub 登録_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 登録_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.サービス実施者TableAdapter.Fill(Me.わりあてーる体験版_H21FY_DataSet.サービス実施者)
         Me.サービス受給者TableAdapter.Fill(Me.わりあてーる体験版_H21FY_DataSet.サービス受給者)
         Me.介護支援事業者TableAdapter.Fill(Me.わりあてーる体験版_H21FY_DataSet.介護支援事業者)
@@ -93,7 +93,7 @@ Partial Public Class 登録
 
     End Sub
 
-    Private Sub 登録_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub 登録_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         If SW = True Then
             '実行時に背景に文字列描画
             Call 作成(e)
