@@ -40,7 +40,7 @@ Partial Public Class 実施記録兼確認書
     ''' Paint draws the title only while this is True; otherwise it clears the form to BackColor.
     ''' </summary>
     Private SW As Boolean
-    Dim cn As OleDbConnection
+    Dim cn As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
     ''' <summary>
     ''' Index of the shown row in the result ordered by 割当表.番号. The same index points at the same
     ''' client on each reload only while the data is unchanged.
@@ -142,10 +142,25 @@ Partial Public Class 実施記録兼確認書
 
     End Sub
 
+    Private Sub 実施計画実績()
+        Dim 月初 As Date = DateSerial(Mid(担当割当.cbo実施年月1.Text, 2, 2) + 1988, Microsoft.VisualBasic.Right(担当割当.cbo実施年月1.Text, 2), 1)
+        Dim 日数 As Integer = Date.DaysInMonth(月初.Year, 月初.Month)
+        For n As Integer = 0 To 30
+            Controls("lblWeekDay" & n).Text = Mid("日月火水木金土", 月初.AddDays(n).DayOfWeek + 1, 1)
+            Controls("lblWeekDay" & n).Visible = n < 日数
+            Controls("lbl計" & n + 1).Visible = n < 日数
+            Controls("lbl実" & n + 1).Visible = n < 日数
+        Next
+        lbl29.Visible = 日数 >= 29
+        lbl30.Visible = 日数 >= 30
+        lbl31.Visible = 日数 >= 31
+        計画.d()
+    End Sub
+
     ''' <summary>
     ''' Each click re-reads the rows for the same worker and month, then moves one row forward.
     ''' </summary>
-    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
         Dim da As OleDb.OleDbDataAdapter
         Dim dtb As DataTable
         da = New OleDbDataAdapter("SELECT 割当表.番号, サービス受給者.氏名, サービス受給者.サービス内容, サービス受給者.郵便番号, " _
@@ -185,7 +200,7 @@ Partial Public Class 実施記録兼確認書
     ''' <summary>
     ''' Shows row 0 of a fresh query. If the table is empty, Rows(0) throws.
     ''' </summary>
-    Private Sub btnFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirst.Click
         Dim da As OleDb.OleDbDataAdapter
         Dim dtb As DataTable
         da = New OleDbDataAdapter("SELECT 割当表.番号, サービス受給者.氏名, サービス受給者.サービス内容, サービス受給者.郵便番号, " _
@@ -253,7 +268,7 @@ Partial Public Class 実施記録兼確認書
     ''' <summary>
     ''' Shows the row at Count - 1. An empty result makes this Rows(-1), which throws.
     ''' </summary>
-    Private Sub btnLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLast.Click
         Dim da As OleDb.OleDbDataAdapter
         Dim dtb As DataTable
         da = New OleDbDataAdapter("SELECT 割当表.番号, サービス受給者.氏名, サービス受給者.サービス内容, サービス受給者.郵便番号, " _
