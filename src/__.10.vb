@@ -131,7 +131,7 @@ Partial Class 登録
         ' When no row matches, txtSMTP keeps whatever text it already has.
         If dt.Rows.Count > 0 Then
 
-            txtSMTP.Text = dt(0)("SMTP").ToString()
+            txtSMTP.Text = dt.Rows(0)("SMTP").ToString()
 
         End If
 
@@ -242,6 +242,10 @@ Partial Class 登録
     Private Sub txt郵便番号_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles txt郵便番号.MouseUp
         '郵便番号数字を押して、級地区分ボックスをクリアする。
         txt級地区分.Text = ""
+    End Sub
+
+    Private Sub txt所在地_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt所在地.TextChanged
+        If txt所在地.Focused Then txt級地区分.Text = ""
     End Sub
 
 End Class

@@ -6,7 +6,7 @@ Partial Public Class 登録
     ''' Fills the four bound tables first, then reads the registration and staff rows again over a
     ''' separate OLE DB connection to set up the mail fields and workday boxes.
     ''' </summary>
-    Private Sub 登録_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub 登録_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.サービス実施者TableAdapter.Fill(Me.わりあてーる体験版_H21FY_DataSet.サービス実施者)
         Me.サービス受給者TableAdapter.Fill(Me.わりあてーる体験版_H21FY_DataSet.サービス受給者)
         Me.介護支援事業者TableAdapter.Fill(Me.わりあてーる体験版_H21FY_DataSet.介護支援事業者)
@@ -35,7 +35,7 @@ Partial Public Class 登録
         ' Expects at least one registration row, and only the first row decides. A DBNull SMTP
         ' value also gives "" through ToString, so the SMTP fields show whenever nothing is
         ' stored.
-        If Table(0)("SMTP").ToString <> "" Then
+        If Table.Rows(0)("SMTP").ToString <> "" Then
             lblSMTP.Visible = False
             txtSMTP.Visible = False
             Panel12.Visible = False
@@ -60,31 +60,31 @@ Partial Public Class 登録
         If Table2.Rows.Count <> 0 Then
             ' Boxes are only ever ticked here, never cleared, so a box already ticked keeps its
             ' state when the stored value is not "True".
-            If Table2(0)("出勤日月") = "True" Then
+            If Table2.Rows(0)("出勤日月") = "True" Then
                 chk出勤日月.Checked = True
             End If
 
-            If Table2(0)("出勤日火") = "True" Then
+            If Table2.Rows(0)("出勤日火") = "True" Then
                 chk出勤日火.Checked = True
             End If
 
-            If Table2(0)("出勤日水") = "True" Then
+            If Table2.Rows(0)("出勤日水") = "True" Then
                 chk出勤日水.Checked = True
             End If
 
-            If Table2(0)("出勤日木") = "True" Then
+            If Table2.Rows(0)("出勤日木") = "True" Then
                 chk出勤日木.Checked = True
             End If
 
-            If Table2(0)("出勤日金") = "True" Then
+            If Table2.Rows(0)("出勤日金") = "True" Then
                 chk出勤日金.Checked = True
             End If
 
-            If Table2(0)("出勤日土") = "True" Then
+            If Table2.Rows(0)("出勤日土") = "True" Then
                 chk出勤日土.Checked = True
             End If
 
-            If Table2(0)("出勤日日") = "True" Then
+            If Table2.Rows(0)("出勤日日") = "True" Then
                 chk出勤日日.Checked = True
             End If
         End If
@@ -93,7 +93,7 @@ Partial Public Class 登録
 
     End Sub
 
-    Private Sub 登録_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub 登録_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Me.Paint
         If SW = True Then
             '実行時に背景に文字列描画
             Call 作成(e)
