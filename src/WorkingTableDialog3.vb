@@ -1,0 +1,23 @@
+Public Class WorkingTableDialog3
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+        For Each rdbHrs As RadioButton In Me.grpHrs.Controls
+            For Each rdbMins As RadioButton In Me.grpMins.Controls
+                If rdbHrs.Checked And rdbMins.Checked = True Then
+                    If rdbHrs.TabIndex <= 9 Then
+                        登録.txt時間帯開始.Text = "0" & rdbHrs.TabIndex & ":" & Microsoft.VisualBasic.Right(rdbMins.Name, 2)
+                    Else
+                        登録.txt時間帯開始.Text = rdbHrs.TabIndex & ":" & Microsoft.VisualBasic.Right(rdbMins.Name, 2)
+                    End If
+                End If
+            Next
+        Next
+        Me.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.Close()
+    End Sub
+
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.Close()
+    End Sub
+
+End Class
