@@ -120,7 +120,7 @@ Partial Class 登録
 
     Private Sub Panel1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel1.DoubleClick
 
-        Dim cnString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる\わりあてーる_H21FY_.mdb"
+        Dim cnString As String = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb"
         Dim conn As New System.Data.OleDb.OleDbConnection(cnString)
         Dim da As New OleDbDataAdapter("SELECT * FROM 事業者登録 WHERE 居宅サービス事業所番号 = ?", conn)
         da.SelectCommand.Parameters.AddWithValue("?", txt事業所番号.Text)

@@ -12,8 +12,7 @@ Friend Module Harness
     ' Makes a run folder from the shipped data (the start script's own preparation) and works in it.
     Function NewRun() As String
         Dim dir = Path.Combine(Path.GetTempPath(), "run-" & Guid.NewGuid().ToString("N"))
-        Dim p = Process.Start(New ProcessStartInfo("bash", """" & Path.Combine(Repo, "src/データ/prepare.sh") & """ """ & dir & """") With {.UseShellExecute = False})
-        p.WaitForExit()
+        Shell("bash " & Path.Combine(Repo, "src/データ/prepare.sh") & " " & dir, AppWinStyle.Hide, True)
         Environment.CurrentDirectory = dir
         Environment.SetEnvironmentVariable("PATH", Path.Combine(Repo, "stubs/bin") & ":" & Environment.GetEnvironmentVariable("PATH"))
         Return dir
