@@ -97,7 +97,7 @@ Partial Public Class 登録
         Dim cAryStrBuff As Char() = cSplit.ToCharArray()
 
         Dim sr As StreamReader
-        sr = New StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.Default)
+        sr = New StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         Dim sAryBuffz As String()
         Dim sBuffz As String
@@ -240,7 +240,7 @@ Partial Public Class 登録
         Dim cAryStrBuff As Char() = cSplit.ToCharArray()
 
         Dim sr As StreamReader
-        sr = New StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.Default)
+        sr = New StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         Dim sAryBuffz As String()
         Dim sBuffz As String

@@ -94,7 +94,7 @@ System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         strF = " ".ToCharArray
 
-        sr = New StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.Default)
+        sr = New StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.GetEncoding("Shift_JIS"))
 
         Do While sr.Peek() >= 0
             strBuff = sr.ReadLine() '1行ずつ読み込み

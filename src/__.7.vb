@@ -76,7 +76,7 @@ Partial Public Class 登録
         End If
 
         chr = a.ToCharArray()
-        Dim f As New IO.StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.Default)
+        Dim f As New IO.StreamReader("C:\Windows\temp\Zip.txt", System.Text.Encoding.GetEncoding("Shift_JIS"))
         ' Scanning continues after a match, so the last matching line sets the address.
         Do While f.Peek() >= 0
             tmp = f.ReadLine()

@@ -5,7 +5,7 @@ set -e
 data=$(cd "$(dirname "$0")" && pwd)
 folder=${1:?usage: prepare.sh <folder>}
 app="$folder/C:/わりあてーる体験版"
-mkdir -p "$app" "$folder/C:/Windows/temp" "$folder/C:/わりあてーる"
+mkdir -p "$app" "$folder/C:/Windows/temp"
 
 make_db() {
     if [ ! -e "$2" ]; then
@@ -16,10 +16,10 @@ make_db() {
 }
 make_db h21fy.sql "$app/わりあてーる体験版_H21FY_.mdb"
 make_db h27fyrev.sql "$app/介護給付費単位数等サービスコード_H27FYRev.mdb"
-# __.10.vb:123 opens the full version's path; it is the same database.
-ln -sfn ../わりあてーる体験版/わりあてーる体験版_H21FY_.mdb "$folder/C:/わりあてーる/わりあてーる_H21FY_.mdb"
 
 for t in 週間シフト表 実施計画表 実施記録兼確認書; do
     if [ -f "$data/$t.xltx" ]; then cp "$data/$t.xltx" "$app/"; fi
 done
 cp "$data/temp1.csv" "$folder/C:/Windows/temp/temp1.csv"
+# Mono's File.Exists does not map a relative C:\ path; a link under the literal name answers for the cache file.
+ln -sfn C:/Windows/temp/Zip.txt "$folder/C:\\Windows\\temp\\Zip.txt"
