@@ -39,6 +39,19 @@ Friend Module Harness
         If failure IsNot Nothing Then Throw New Exception(failure.ToString(), failure)
     End Sub
 
+    ' The program's default form instances of this thread.
+    Function Forms() As わりあてーる体験版.My.MyProject.MyForms
+        Return わりあてーる体験版.My.MyProject.Forms
+    End Function
+
+    ' Starts as a user does: LoginForm1, then OK; returns 登録.
+    Function Start() As 登録
+        Forms.LoginForm1.Show()
+        Forms.LoginForm1.OK.PerformClick()
+        Application.DoEvents()
+        Return Forms.登録
+    End Function
+
     ' Runs action and answers each modal window it shows, in turn: a DialogResult answers a message box,
     ' an Action(Of Form) works another dialog. Returns the message boxes' texts.
     Function Answer(action As Action, ParamArray replies() As Object) As List(Of String)

@@ -2,13 +2,9 @@
 Public Class J01_Start
     <Fact> Public Sub OkOpens登録WithTheSampleDataInItsTabs()
         OnUi(Sub()
-                 Dim forms = わりあてーる体験版.My.MyProject.Forms
-                 forms.LoginForm1.Show()
-                 forms.LoginForm1.OK.PerformClick()
-                 Application.DoEvents()
-                 Dim f = forms.登録
+                 Dim f = Start()
                  Assert.True(f.Visible)
-                 Assert.False(forms.LoginForm1.Visible)
+                 Assert.False(Forms.LoginForm1.Visible)
                  Assert.Equal("あおば訪問介護ステーション", f.txt事業所名.Text)
                  f.TabControl1.SelectedIndex = 1
                  Assert.Equal("木村和子", f.txt実施者氏名.Text)
@@ -19,7 +15,7 @@ Public Class J01_Start
 
     <Fact> Public Sub CancelEndsTheProgram()
         OnUi(Sub()
-                 Dim login = わりあてーる体験版.My.MyProject.Forms.LoginForm1
+                 Dim login = Forms.LoginForm1
                  login.Show()
                  login.Cancel.PerformClick()
                  Assert.True(login.IsDisposed)
