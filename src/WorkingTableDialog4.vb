@@ -1,23 +1,10 @@
+' The visit's end-time picker: WorkingTableDialog3 writing 登録.txt時間帯終了.
 Public Class WorkingTableDialog4
-    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
-        For Each spctrlHrs As RadioButton In grpHrs.Controls
-            For Each spctrlMins As RadioButton In grpMins.Controls
-                If spctrlHrs.Checked And spctrlMins.Checked Then
-                    If spctrlHrs.TabIndex <= 9 Then
-                        登録.txt時間帯終了.Text = "0" & spctrlHrs.TabIndex & ":" & Strings.Right(spctrlMins.Name, 2)
-                    Else
-                        登録.txt時間帯終了.Text = spctrlHrs.TabIndex & ":" & Strings.Right(spctrlMins.Name, 2)
-                    End If
-                End If
-            Next
-        Next
-        Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.Close()
-    End Sub
+    Inherits WorkingTableDialog3
 
-    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
-        Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.Close()
-    End Sub
-
+    Protected Overrides ReadOnly Property 時刻欄 As TextBox
+        Get
+            Return 登録.txt時間帯終了
+        End Get
+    End Property
 End Class
