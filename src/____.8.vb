@@ -94,7 +94,7 @@ Partial Public Class 担当割当
                         ' fills it.
                         cmd2.Parameters.AddWithValue("?", cbo介護スタッフ.Text)
                         時間帯終了 = cmd2.ExecuteScalar
-                        If Date.Now.ToLongTimeString > 時間帯終了 Then
+                        If Date.Now.ToLongTimeString > TimeSerial(Hour(時間帯終了), Minute(時間帯終了), Second(時間帯終了)) Then
                             '月の本日の終了時刻を過ぎているので、勤務は終了しました。
                             Select Case DateTime.Today.DayOfWeek
                                 ' When today's real weekday equals the chosen day, the message
@@ -162,7 +162,7 @@ Partial Public Class 担当割当
                                     Case System.DayOfWeek.Saturday
                                         txtステータス.Text = "今日は「土曜」です。" & vbNewLine & "今日が「月曜」だとすると、" & cbo介護スタッフ.Text & "さんは、計画では、現在、" & DataGridView1.Rows(i).Cells(0).Value & "さんを介護中です。"
                                 End Select
-                            ElseIf txtステータス.Text <> "" And Strings.Left(cbo介護スタッフ.Text, 2) <> Strings.Left(txtステータス.Text, 2) Then
+                            ElseIf txtステータス.Text <> "" And InStr(txtステータス.Text, cbo介護スタッフ.Text) = 0 Then
                                 ' 既に重複した表示がなされている場合
                                 txtステータス.Text = ""
                             ElseIf 時刻現在 < 時間帯開始時刻 And txtステータス.Text = "" Then
@@ -258,7 +258,7 @@ Partial Public Class 担当割当
                         cmd2 = New OleDb.OleDbCommand("SELECT Max(割当表.終了) AS 時間帯終了の最大 FROM 割当表 WHERE (割当表.介護スタッフ)=? And (割当表.利用日)='火' ", cn)
                         cmd2.Parameters.AddWithValue("?", cbo介護スタッフ.Text)
                         時間帯終了 = cmd2.ExecuteScalar
-                        If Date.Now.ToLongTimeString > 時間帯終了 Then
+                        If Date.Now.ToLongTimeString > TimeSerial(Hour(時間帯終了), Minute(時間帯終了), Second(時間帯終了)) Then
                             ' Today's real weekday only picks the wording of the finished message.
                             Select Case DateTime.Today.DayOfWeek
                                 Case System.DayOfWeek.Sunday
@@ -309,7 +309,7 @@ Partial Public Class 担当割当
                                     Case System.DayOfWeek.Saturday
                                         txtステータス.Text = "今日は「土曜」です。" & vbNewLine & "今日が「火曜」だとすると、" & cbo介護スタッフ.Text & "さんは、計画では、現在、" & DataGridView1.Rows(i).Cells(0).Value & "さんを介護中です。"
                                 End Select
-                            ElseIf txtステータス.Text <> "" And Strings.Left(cbo介護スタッフ.Text, 2) <> Strings.Left(txtステータス.Text, 2) Then
+                            ElseIf txtステータス.Text <> "" And InStr(txtステータス.Text, cbo介護スタッフ.Text) = 0 Then
                                 ' 既に重複した表示がなされている場合
                                 txtステータス.Text = ""
                             ElseIf 時刻現在 < 時間帯開始時刻 And txtステータス.Text = "" Then
@@ -392,7 +392,7 @@ Partial Public Class 担当割当
                         cmd2 = New OleDb.OleDbCommand("SELECT Max(割当表.終了) AS 時間帯終了の最大 FROM 割当表 WHERE (割当表.介護スタッフ)=? And (割当表.利用日)='水' ", cn)
                         cmd2.Parameters.AddWithValue("?", cbo介護スタッフ.Text)
                         時間帯終了 = cmd2.ExecuteScalar
-                        If Date.Now.ToLongTimeString > 時間帯終了 Then
+                        If Date.Now.ToLongTimeString > TimeSerial(Hour(時間帯終了), Minute(時間帯終了), Second(時間帯終了)) Then
                             Select Case DateTime.Today.DayOfWeek
                                 Case System.DayOfWeek.Sunday
                                     txtステータス.Text = "今日は「日曜」です。" & vbNewLine & "今日が「水曜」だとすると、" & cbo介護スタッフ.Text & "さんの本日の介護は、終了しました。"
@@ -441,7 +441,7 @@ Partial Public Class 担当割当
                                     Case System.DayOfWeek.Saturday
                                         txtステータス.Text = "今日は「土曜」です。" & vbNewLine & "今日が「水曜」だとすると、" & cbo介護スタッフ.Text & "さんは、計画では、現在、" & DataGridView1.Rows(i).Cells(0).Value & "さんを介護中です。"
                                 End Select
-                            ElseIf txtステータス.Text <> "" And Strings.Left(cbo介護スタッフ.Text, 2) <> Strings.Left(txtステータス.Text, 2) Then
+                            ElseIf txtステータス.Text <> "" And InStr(txtステータス.Text, cbo介護スタッフ.Text) = 0 Then
                                 ' 既に重複した表示がなされている場合
                                 txtステータス.Text = ""
                             ElseIf 時刻現在 < 時間帯開始時刻 And txtステータス.Text = "" Then
@@ -520,7 +520,7 @@ Partial Public Class 担当割当
                         cmd2 = New OleDb.OleDbCommand("SELECT Max(割当表.終了) AS 時間帯終了の最大 FROM 割当表 WHERE (割当表.介護スタッフ)=? And (割当表.利用日)='木' ", cn)
                         cmd2.Parameters.AddWithValue("?", cbo介護スタッフ.Text)
                         時間帯終了 = cmd2.ExecuteScalar
-                        If Date.Now.ToLongTimeString > 時間帯終了 Then
+                        If Date.Now.ToLongTimeString > TimeSerial(Hour(時間帯終了), Minute(時間帯終了), Second(時間帯終了)) Then
                             Select Case DateTime.Today.DayOfWeek
                                 Case System.DayOfWeek.Sunday
                                     txtステータス.Text = "今日は「日曜」です。" & vbNewLine & "今日が「木曜」だとすると、" & cbo介護スタッフ.Text & "さんの本日の介護は、終了しました。"
@@ -568,7 +568,7 @@ Partial Public Class 担当割当
                                     Case System.DayOfWeek.Saturday
                                         txtステータス.Text = "今日は「土曜」です。" & vbNewLine & "今日が「木曜」だとすると、" & cbo介護スタッフ.Text & "さんは、計画では、現在、" & DataGridView1.Rows(i).Cells(0).Value & "さんを介護中です。"
                                 End Select
-                            ElseIf txtステータス.Text <> "" And Strings.Left(cbo介護スタッフ.Text, 2) <> Strings.Left(txtステータス.Text, 2) Then
+                            ElseIf txtステータス.Text <> "" And InStr(txtステータス.Text, cbo介護スタッフ.Text) = 0 Then
                                 ' 既に重複した表示がなされている場合
                                 txtステータス.Text = ""
                             ElseIf 時刻現在 < 時間帯開始時刻 And txtステータス.Text = "" Then
@@ -647,7 +647,7 @@ Partial Public Class 担当割当
                         cmd2 = New OleDb.OleDbCommand("SELECT Max(割当表.終了) AS 時間帯終了の最大 FROM 割当表 WHERE (割当表.介護スタッフ)=? And (割当表.利用日)='金' ", cn)
                         cmd2.Parameters.AddWithValue("?", cbo介護スタッフ.Text)
                         時間帯終了 = cmd2.ExecuteScalar
-                        If Date.Now.ToLongTimeString > 時間帯終了 Then
+                        If Date.Now.ToLongTimeString > TimeSerial(Hour(時間帯終了), Minute(時間帯終了), Second(時間帯終了)) Then
                             Select Case DateTime.Today.DayOfWeek
                                 Case System.DayOfWeek.Sunday
                                     txtステータス.Text = "今日は「日曜」です。" & vbNewLine & "今日が「金曜」だとすると、" & cbo介護スタッフ.Text & "さんの本日の介護は、終了しました。"
@@ -695,7 +695,7 @@ Partial Public Class 担当割当
                                     Case System.DayOfWeek.Saturday
                                         txtステータス.Text = "今日は「土曜」です。" & vbNewLine & "今日が「金曜」だとすると、" & cbo介護スタッフ.Text & "さんは、計画では、現在、" & DataGridView1.Rows(i).Cells(0).Value & "さんを介護中です。"
                                 End Select
-                            ElseIf txtステータス.Text <> "" And Strings.Left(cbo介護スタッフ.Text, 2) <> Strings.Left(txtステータス.Text, 2) Then
+                            ElseIf txtステータス.Text <> "" And InStr(txtステータス.Text, cbo介護スタッフ.Text) = 0 Then
                                 ' 既に重複した表示がなされている場合
                                 txtステータス.Text = ""
                             ElseIf 時刻現在 < 時間帯開始時刻 And txtステータス.Text = "" Then
@@ -772,7 +772,7 @@ Partial Public Class 担当割当
                         cmd2 = New OleDb.OleDbCommand("SELECT Max(割当表.終了) AS 時間帯終了の最大 FROM 割当表 WHERE (割当表.介護スタッフ)=? And (割当表.利用日)='土' ", cn)
                         cmd2.Parameters.AddWithValue("?", cbo介護スタッフ.Text)
                         時間帯終了 = cmd2.ExecuteScalar
-                        If Date.Now.ToLongTimeString > 時間帯終了 Then
+                        If Date.Now.ToLongTimeString > TimeSerial(Hour(時間帯終了), Minute(時間帯終了), Second(時間帯終了)) Then
                             Select Case DateTime.Today.DayOfWeek
                                 Case System.DayOfWeek.Sunday
                                     txtステータス.Text = "今日は「日曜」です。" & vbNewLine & "今日が「土曜」だとすると、" & cbo介護スタッフ.Text & "さんの本日の介護は、終了しました。"
@@ -818,7 +818,7 @@ Partial Public Class 担当割当
                                     Case System.DayOfWeek.Saturday
                                         txtステータス.Text = "今日は「土曜」です。" & cbo介護スタッフ.Text & "さんは、計画では、現在、" & DataGridView1.Rows(i).Cells(0).Value & "さんを介護中です。"
                                 End Select
-                            ElseIf txtステータス.Text <> "" And Strings.Left(cbo介護スタッフ.Text, 2) <> Strings.Left(txtステータス.Text, 2) Then
+                            ElseIf txtステータス.Text <> "" And InStr(txtステータス.Text, cbo介護スタッフ.Text) = 0 Then
                                 ' 既に重複した表示がなされている場合
                                 txtステータス.Text = ""
                             ElseIf 時刻現在 < 時間帯開始時刻 And txtステータス.Text = "" Then
@@ -895,7 +895,7 @@ Partial Public Class 担当割当
                         cmd2 = New OleDb.OleDbCommand("SELECT Max(割当表.終了) AS 時間帯終了の最大 FROM 割当表 WHERE (割当表.介護スタッフ)=? And (割当表.利用日)='日' ", cn)
                         cmd2.Parameters.AddWithValue("?", cbo介護スタッフ.Text)
                         時間帯終了 = cmd2.ExecuteScalar
-                        If Date.Now.ToLongTimeString > 時間帯終了 Then
+                        If Date.Now.ToLongTimeString > TimeSerial(Hour(時間帯終了), Minute(時間帯終了), Second(時間帯終了)) Then
                             Select Case DateTime.Today.DayOfWeek
                                 ' System.DayOfWeek.Sunday is the real Sunday, so the plain message
                                 ' is used.
@@ -943,7 +943,7 @@ Partial Public Class 担当割当
                                     Case System.DayOfWeek.Saturday
                                         txtステータス.Text = "今日は「土曜」です。" & vbNewLine & "今日が「日曜」だとすると、" & cbo介護スタッフ.Text & "さんは、計画では、現在、" & DataGridView1.Rows(i).Cells(0).Value & "さんを介護中です。"
                                 End Select
-                            ElseIf txtステータス.Text <> "" And Strings.Left(cbo介護スタッフ.Text, 2) <> Strings.Left(txtステータス.Text, 2) Then
+                            ElseIf txtステータス.Text <> "" And InStr(txtステータス.Text, cbo介護スタッフ.Text) = 0 Then
                                 ' 既に重複した表示がなされている場合
                                 txtステータス.Text = ""
                             ElseIf 時刻現在 < 時間帯開始時刻 And txtステータス.Text = "" Then
