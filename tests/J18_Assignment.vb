@@ -1,0 +1,201 @@
+' J18–J25: the assignment screen 担当割当, reached from 登録's 担当者割当へ.
+Friend Module AssignmentScreen
+    ' 担当者割当へ sits on 登録's 利用者 tab.
+    Function Open() As 担当割当
+        Dim r = Start()
+        r.TabControl1.SelectedIndex = 2
+        r.btn担当者割当.PerformClick()
+        Application.DoEvents()
+        Return Forms.担当割当
+    End Function
+
+    ' The shown values of a grid's column, the new-record row left out.
+    Function Column(grid As DataGridView, index As Integer) As String()
+        Return grid.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(index).FormattedValue)).ToArray()
+    End Function
+
+    Function Staff(day As String) As String()
+        Return Query("SELECT 介護スタッフ FROM 割当表 WHERE 利用日=? ORDER BY 番号", day).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()).ToArray()
+    End Function
+
+    Sub Raise(c As Control, method As String, e As EventArgs)
+        c.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {e})
+    End Sub
+
+    ' 手動割当 as a user does it: the first click (on the client cell) gives the hint and opens the staff list,
+    ' then the staff member is chosen, the staff cell selected and 手動割当 clicked again, answered 「はい」.
+    Function Reassign(f As 担当割当, row As Integer, staffIndex As Integer) As List(Of String)
+        Dim grid = f.サービス受給者DataGridView
+        grid.CurrentCell = grid.Rows(row).Cells(0)
+        Dim texts = Answer(Sub() f.btn手動割当.PerformClick(), DialogResult.OK)
+        f.cboサービス実施者.SelectedIndex = staffIndex
+        grid.CurrentCell = grid.Rows(row).Cells(4)
+        texts.AddRange(Answer(Sub() f.btn手動割当.PerformClick(), DialogResult.Yes))
+        Return texts
+    End Function
+End Module
+
+Public Class J18_VisitsOfAWeekday
+    <Fact> Public Sub OpeningAndChoosingAWeekdayListVisitsByStartAndTheDaysStaff()
+        OnUi(Sub()
+                 Dim f = Open()
+                 Assert.True(f.Visible)
+                 Assert.False(Forms.登録.Visible)
+                 Assert.Equal("月", f.cbo曜日0.Text)
+                 Assert.Equal({"田中キヨ", "渡辺正男", "加藤茂", "山口清"}, Column(f.サービス受給者DataGridView, 0))
+                 Assert.Equal({"9:00", "9:30", "13:00", "15:30"}, Column(f.サービス受給者DataGridView, 2))
+                 Assert.Equal({"木村和子", "中島美穂", "松本由紀"}, f.cboサービス実施者.Items.Cast(Of String))
+                 f.cbo曜日0.SelectedItem = "日"
+                 Assert.Equal({"伊藤ハル", "加藤茂", "山口清"}, Column(f.サービス受給者DataGridView, 0))
+                 Assert.Equal({"10:30", "14:30", "16:30"}, Column(f.サービス受給者DataGridView, 3))
+                 Assert.Equal({"小林健二", "松本由紀"}, f.cboサービス実施者.Items.Cast(Of String))
+             End Sub)
+    End Sub
+End Class
+
+Public Class J19_AutomaticAssignment
+    <Fact> Public Sub GivesTheVisitsToTheWorkingStaffAndWritesThem()
+        OnUi(Sub()
+                 Dim f = Open()
+                 f.cbo実施年月0.Text = "H27.05"
+                 f.btn自動割当.PerformClick()
+                 Assert.Equal({"木村和子", "中島美穂", "松本由紀", "木村和子"}, Column(f.サービス受給者DataGridView, 4))
+                 Dim rows = Query("SELECT 利用者, 介護スタッフ, 実施年月 FROM 割当表 WHERE 利用日='月' ORDER BY 番号").Rows
+                 Assert.Equal({"田中キヨ 木村和子 H27.05", "渡辺正男 中島美穂 H27.05", "加藤茂 松本由紀 H27.05", "山口清 木村和子 H27.05"},
+                              rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)))
+             End Sub)
+    End Sub
+
+    ' Sunday: 小林健二 ends 伊藤ハル at 10:30; 山口清 starts at 15:30, 300 minutes later. 山口清 is first given to
+    ' 松本由紀 by hand, so whether 自動割当 hands the visit on to 小林健二 shows in 割当表.
+    <Fact> Public Sub ReusesStaffOnlyWhenEndPlusTravelIsNotAfterTheNextStart()
+        OnUi(Sub()
+                 Dim f = Open()
+                 f.cbo曜日0.SelectedItem = "日"
+                 Reassign(f, 2, 1)
+                 Assert.Equal({"小林健二", "松本由紀", "松本由紀"}, Staff("日"))
+                 f.cbo移動時間.Text = "301"
+                 f.btn自動割当.PerformClick()
+                 Assert.Equal({"小林健二", "松本由紀", "松本由紀"}, Staff("日"))
+                 f.cbo移動時間.Text = "300"
+                 f.btn自動割当.PerformClick()
+                 Assert.Equal({"小林健二", "松本由紀", "小林健二"}, Staff("日"))
+             End Sub)
+    End Sub
+End Class
+
+Public Class J20_ManualAssignment
+    <Fact> Public Sub TheStaffCellTakesTheChosenStaffAndAnotherColumnOnlyGivesItsMessage()
+        OnUi(Sub()
+                 Dim f = Open()
+                 Dim grid = f.サービス受給者DataGridView
+                 grid.CurrentCell = grid.Rows(3).Cells(0)
+                 Assert.Equal({"下のリストより、変更する「介護スタッフ」を選択してください。"}, Answer(Sub() f.btn手動割当.PerformClick(), DialogResult.OK))
+                 Assert.Equal({"木村和子", "中島美穂", "松本由紀", "木村和子"}, Staff("月"))
+                 f.cboサービス実施者.SelectedIndex = 1
+                 grid.CurrentCell = grid.Rows(3).Cells(4)
+                 Assert.Equal({"「木村和子」　を「中島美穂」に変更します。" & vbCrLf & "よろしいですか？"}, Answer(Sub() f.btn手動割当.PerformClick(), DialogResult.Yes))
+                 Assert.Equal("中島美穂", grid.Rows(3).Cells(4).Value)
+                 Assert.Equal({"木村和子", "中島美穂", "松本由紀", "中島美穂"}, Staff("月"))
+             End Sub)
+    End Sub
+End Class
+
+Public Class J21_WorkingCheck
+    <Fact> Public Sub ShowsEachStaffMembersLoadAndFirstAndLastVisit()
+        OnUi(Sub()
+                 Dim f = Open()
+                 Assert.Equal({"木村和子さんは、月曜日は2人を担当し、" & vbNewLine & "介護する最初の人は、田中キヨさんで9:00に開始し、" & vbNewLine & "最後の人は、山口清さんで16:30に終了します"},
+                              Answer(Sub() f.btn就業チェック.PerformClick()))
+                 f.cboサービス実施者.SelectedIndex = 2
+                 Assert.Equal({"松本由紀さんは、月曜日は1人を担当し、" & vbNewLine & "介護する最初の人は、加藤茂さんで13:00に開始し、" & vbNewLine & "最後の人は、加藤茂さんで14:30に終了します"},
+                              Answer(Sub() f.btn就業チェック.PerformClick()))
+             End Sub)
+    End Sub
+End Class
+
+Public Class J22_Reset
+    <Fact> Public Sub EmptiesTheStaffColumnOnScreenOnly()
+        OnUi(Sub()
+                 Dim f = Open()
+                 Assert.Equal({"割当てられた「介護スタッフ」をリセットします。" & vbCrLf & "よろしいですか？"}, Answer(Sub() f.cmdReset.PerformClick(), DialogResult.Yes))
+                 Assert.Equal({"", "", "", ""}, Column(f.サービス受給者DataGridView, 4))
+                 Assert.Equal({"木村和子", "中島美穂", "松本由紀", "木村和子"}, Staff("月"))
+             End Sub)
+    End Sub
+End Class
+
+Public Class J23_DeleteAVisit
+    <Fact> Public Sub DeletesTheSelectedClientsVisitOfTheDay()
+        OnUi(Sub()
+                 Dim f = Open()
+                 Dim grid = f.サービス受給者DataGridView
+                 grid.CurrentCell = grid.Rows(1).Cells(0)
+                 grid.Rows(1).Selected = True
+                 Raise(grid, "OnClick", EventArgs.Empty)
+                 Assert.True(f.btn削除.Enabled)
+                 Assert.Equal({"選択中のレコードを削除します。" & vbCrLf & "よろしいですか？", "削除しました。"}, Answer(Sub() f.btn削除.PerformClick(), DialogResult.Yes, DialogResult.OK))
+                 Assert.Equal({"田中キヨ", "加藤茂", "山口清"}, Column(grid, 0))
+                 Assert.Equal(0, Query("SELECT * FROM 割当表 WHERE 利用者='渡辺正男' AND 利用日='月'").Rows.Count)
+                 Assert.Equal(2, Query("SELECT * FROM 割当表 WHERE 利用者='渡辺正男'").Rows.Count)
+                 Assert.False(f.btn削除.Enabled)
+             End Sub)
+    End Sub
+End Class
+
+Public Class J24_StaffDayPlanAndStatus
+    ' 木村和子 on Tuesday: 渡辺正男 9:30–10:30, 山口清 15:30–16:30. The status is the code's for the time now.
+    <Fact> Public Sub ShowsTheStaffMembersVisitsAndTheStatusForNow()
+        OnUi(Sub()
+                 Dim f = Open()
+                 f.TabControl1.SelectedIndex = 1
+                 f.cbo曜日1.SelectedItem = "火"
+                 Dim now = Date.Now
+                 Assert.Equal("木村和子", f.cbo介護スタッフ.Text)
+                 Assert.Equal({"渡辺正男", "山口清"}, Column(f.DataGridView1, 0))
+                 Assert.Equal({"9:30", "15:30"}, Column(f.DataGridView1, 2))
+                 Assert.Equal({"東京都文京区大塚5-3-18", "東京都文京区本郷2-40-11"}, Column(f.DataGridView1, 4))
+                 Assert.Equal({"   03-3941-7753", "   03-3815-6372"}, Column(f.DataGridView1, 5))
+                 Dim t = now.TimeOfDay
+                 Dim state = If(t >= New TimeSpan(16, 30, 1), "さんの本日の介護は、終了しました。",
+                             If(t < New TimeSpan(9, 30, 0), "さんは、計画では、現在、渡辺正男さんの介護のために待機もしくは移動中です。",
+                             If(t < New TimeSpan(10, 30, 0), "さんは、計画では、現在、渡辺正男さんを介護中です。",
+                             If(t < New TimeSpan(15, 30, 0), "さんは、計画では、現在、山口清さんの介護のために待機もしくは移動中です。",
+                                "さんは、計画では、現在、山口清さんを介護中です。"))))
+                 Dim today = "今日は「" & "日月火水木金土".Substring(now.DayOfWeek, 1) & "曜」です。"
+                 Assert.Equal(today & If(now.DayOfWeek = DayOfWeek.Tuesday, "", vbNewLine & "今日が「火曜」だとすると、") & "木村和子" & state, f.txtステータス.Text)
+             End Sub)
+    End Sub
+End Class
+
+Public Class J25_RouteMapUrl
+    Function Opened(count As Integer) As String()
+        For i = 1 To 100
+            If File.Exists("browser.log") AndAlso File.ReadAllLines("browser.log").Length >= count Then Exit For
+            Threading.Thread.Sleep(50)
+        Next
+        Return File.ReadAllLines("browser.log")
+    End Function
+
+    <Fact> Public Sub SavesTheWeekdaysUrlAndOpensItTheLinksAndTheVisitMap()
+        OnUi(Sub()
+                 Dim f = Open()
+                 f.TabControl1.SelectedIndex = 1
+                 Raise(f.tb介護スタッフ別, "OnDoubleClick", EventArgs.Empty)
+                 Assert.True(f.txtURL.Visible)
+                 Assert.Equal("http://route.example/aoba/mon.html", f.txtURL.Text)
+                 f.txtURL.Text = "http://route.example/aoba/mon2.html"
+                 Raise(f.txtURL, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                 Assert.False(f.txtURL.Visible)
+                 Assert.Equal("http://route.example/aoba/mon2.html", Query("SELECT URL月 FROM 事業者登録").Rows(0)(0))
+                 f.Button1.PerformClick()
+                 Assert.Equal("http://route.example/aoba/mon2.html", Opened(1).Last())
+                 Raise(f.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0)))
+                 Assert.Equal("http://nanapi.jp/27742/", Opened(2).Last())
+                 Raise(f.LinkLabel2, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel2.Links(0)))
+                 Assert.Equal("http://blog.example/entry-0001.html", Opened(3).Last())
+                 f.Button2.PerformClick()
+                 Assert.True(Forms.訪問先地図.Visible)
+             End Sub)
+    End Sub
+End Class
