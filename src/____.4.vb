@@ -73,9 +73,10 @@ Partial Public Class 担当割当
                 ' Only hour, minute and second are taken, so both times share the TimeSerial base
                 ' date. Any date part stored in the database does not affect the comparison.
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
-                ' A visit starting exactly at end plus travel (11:20 in the example) is handed
-                ' over. When the test fails, column 4 keeps the staff value loaded from the database.
-                If Shuryo >= Kaishi Then
+                ' The test is strictly later, so a visit starting exactly at end plus travel
+                ' (11:20 in the example) is not handed over. When the test fails, column 4 keeps
+                ' the staff value loaded from the database.
+                If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
                 End If
             Next
@@ -146,7 +147,7 @@ Partial Public Class 担当割当
             For num As Integer = 0 To サービス受給者DataGridView.Rows.Count - 1 - AutoDtstaff.Rows.Count
                 Dim Kaishi As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(num).Cells(3).Value), (Minute(サービス受給者DataGridView.Rows(num).Cells(3).Value) + Val(cbo移動時間.Text)), Second(サービス受給者DataGridView.Rows(num).Cells(3).Value))
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
-                If Shuryo >= Kaishi Then
+                If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
                 End If
             Next
@@ -210,7 +211,7 @@ Partial Public Class 担当割当
             For num As Integer = 0 To サービス受給者DataGridView.Rows.Count - 1 - AutoDtstaff.Rows.Count
                 Dim Kaishi As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(num).Cells(3).Value), (Minute(サービス受給者DataGridView.Rows(num).Cells(3).Value) + Val(cbo移動時間.Text)), Second(サービス受給者DataGridView.Rows(num).Cells(3).Value))
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
-                If Shuryo >= Kaishi Then
+                If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
                 End If
             Next
@@ -274,7 +275,7 @@ Partial Public Class 担当割当
             For num As Integer = 0 To サービス受給者DataGridView.Rows.Count - 1 - AutoDtstaff.Rows.Count
                 Dim Kaishi As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(num).Cells(3).Value), (Minute(サービス受給者DataGridView.Rows(num).Cells(3).Value) + Val(cbo移動時間.Text)), Second(サービス受給者DataGridView.Rows(num).Cells(3).Value))
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
-                If Shuryo >= Kaishi Then
+                If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
                 End If
             Next
@@ -337,7 +338,7 @@ Partial Public Class 担当割当
             For num As Integer = 0 To サービス受給者DataGridView.Rows.Count - 1 - AutoDtstaff.Rows.Count
                 Dim Kaishi As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(num).Cells(3).Value), (Minute(サービス受給者DataGridView.Rows(num).Cells(3).Value) + Val(cbo移動時間.Text)), Second(サービス受給者DataGridView.Rows(num).Cells(3).Value))
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
-                If Shuryo >= Kaishi Then
+                If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
                 End If
             Next
@@ -400,7 +401,7 @@ Partial Public Class 担当割当
             For num As Integer = 0 To サービス受給者DataGridView.Rows.Count - 1 - AutoDtstaff.Rows.Count
                 Dim Kaishi As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(num).Cells(3).Value), (Minute(サービス受給者DataGridView.Rows(num).Cells(3).Value) + Val(cbo移動時間.Text)), Second(サービス受給者DataGridView.Rows(num).Cells(3).Value))
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
-                If Shuryo >= Kaishi Then
+                If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
                 End If
             Next
@@ -463,7 +464,7 @@ Partial Public Class 担当割当
             For num As Integer = 0 To サービス受給者DataGridView.Rows.Count - 1 - AutoDtstaff.Rows.Count
                 Dim Kaishi As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(num).Cells(3).Value), (Minute(サービス受給者DataGridView.Rows(num).Cells(3).Value) + Val(cbo移動時間.Text)), Second(サービス受給者DataGridView.Rows(num).Cells(3).Value))
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
-                If Shuryo >= Kaishi Then
+                If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
                 End If
             Next
