@@ -67,17 +67,18 @@ Public Class J19_AutomaticAssignment
     End Sub
 
     ' Sunday: 小林健二 ends 伊藤ハル at 10:30; 山口清 starts at 15:30, 300 minutes later. 山口清 is first given to
-    ' 松本由紀 by hand, so whether 自動割当 hands the visit on to 小林健二 shows in 割当表.
-    <Fact> Public Sub ReusesStaffOnlyWhenEndPlusTravelIsNotAfterTheNextStart()
+    ' 松本由紀 by hand, so whether 自動割当 hands the visit on to 小林健二 shows in 割当表: only when the previous
+    ' end plus the travel minutes is before the next start.
+    <Fact> Public Sub ReusesStaffOnlyWhenEndPlusTravelIsBeforeTheNextStart()
         OnUi(Sub()
                  Dim f = Open()
                  f.cbo曜日0.SelectedItem = "日"
                  Reassign(f, 2, 1)
                  Assert.Equal({"小林健二", "松本由紀", "松本由紀"}, Staff("日"))
-                 f.cbo移動時間.Text = "301"
+                 f.cbo移動時間.Text = "300"
                  f.btn自動割当.PerformClick()
                  Assert.Equal({"小林健二", "松本由紀", "松本由紀"}, Staff("日"))
-                 f.cbo移動時間.Text = "300"
+                 f.cbo移動時間.Text = "299"
                  f.btn自動割当.PerformClick()
                  Assert.Equal({"小林健二", "松本由紀", "小林健二"}, Staff("日"))
              End Sub)
