@@ -1,4 +1,4 @@
-Option Strict Off
+﻿Option Strict Off
 Option Explicit On
 
 
@@ -290,7 +290,6 @@ Partial Public Class わりあてーる体験版_H21FY_DataSet
             MyBase.Columns.Add(New Global.System.Data.DataColumn("連絡先", GetType(String), Nothing, Global.System.Data.MappingType.Element))
             MyBase.Columns.Add(New Global.System.Data.DataColumn("担当", GetType(String), Nothing, Global.System.Data.MappingType.Element))
             MyBase.Columns.Add(New Global.System.Data.DataColumn("メールアドレス", GetType(String), Nothing, Global.System.Data.MappingType.Element))
-            Me.PrimaryKey = New Global.System.Data.DataColumn() {MyBase.Columns("整理番号")}
         End Sub
     End Class
     

@@ -1,0 +1,40 @@
+Imports System.Reflection
+
+' J03: the care-support offices on tab サービス事業者.
+Public Class J03_CareSupport
+    <Fact> Public Sub GridAndBoxesShowTheOfficesNewNumberDuplicateAndBlinkPrompt()
+        OnUi(Sub()
+                 Dim f = Start()
+                 Dim g = f.介護支援事業者DataGridView
+                 Assert.Equal(5, g.Rows.Count)
+                 Assert.Equal("こぶし居宅介護支援センター", g.Rows(0).Cells(2).Value)
+                 Assert.Equal("さくら地域包括支援センター", g.Rows(3).Cells(2).Value)
+                 Assert.Equal("こぶし居宅介護支援センター", f.txt介護支援事業所名.Text)
+                 Assert.Equal("長谷川友子", f.txt介護支援事業所担当.Text)
+
+                 Answer(Sub() f.cmdUpdate.PerformClick())
+                 Assert.Equal("更新", f.cmdUpdate.Text)
+                 f.btnAddNew.PerformClick()
+                 Assert.Equal("5", f.txt介護支援事業者整理番号.Text)
+
+                 Dim texts = Answer(Sub() Fire(f.txt介護支援事業所担当, "KeyDown", New KeyEventArgs(Keys.Enter)))
+                 Assert.Equal({"点滅するボタンを点滅後クリックし、データを登録／更新してください"}, texts)
+                 Assert.True(f.Timer2.Enabled)
+                 Assert.Equal(10, f.Timer2.Tag)
+
+                 g.CurrentCell = g.Rows(1).Cells(0)
+                 g.BeginEdit(True)
+                 g.EditingControl.Text = "1"
+                 texts = Answer(Sub() g.CurrentCell = g.Rows(2).Cells(0))
+                 Assert.Equal({"重複エラー"}, texts)
+                 Assert.Equal(1, g.CurrentCell.RowIndex)
+             End Sub)
+    End Sub
+End Class
+
+Friend Module FireEvent
+    ' Raises a control's event the way Windows Forms does, through its On<Event> method.
+    Sub Fire(c As Control, name As String, e As EventArgs)
+        c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+End Module
