@@ -157,6 +157,7 @@ Partial Public Class 登録
             End If
             ' Runs the age-conversion handler before the recipient row is read, whether or not a
             ' service type was entered.
+            txt受給者生年月日.Text = サービス受給者BindingSource.Current("生年月日").ToString
             btnサービス受給者年齢変換_Click(sender, e)
             Dim adapt As New System.Data.OleDb.OleDbDataAdapter("SELECT * FROM サービス受給者 WHERE 氏名=?", conn)
             adapt.SelectCommand.Parameters.AddWithValue("@氏名", txt受給者氏名.Text)
@@ -244,6 +245,7 @@ Partial Public Class 登録
                     End If
                 Next
             End If
+            txt受給者生年月日.Text = サービス受給者BindingSource.Current("生年月日").ToString
             btnサービス受給者年齢変換_Click(sender, e)
             Dim adapt As New System.Data.OleDb.OleDbDataAdapter("SELECT * FROM サービス受給者 WHERE 氏名=?", conn)
             adapt.SelectCommand.Parameters.AddWithValue("@氏名", txt受給者氏名.Text)

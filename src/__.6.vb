@@ -107,6 +107,7 @@ Partial Public Class 登録
                 Next
             End If
 
+            txt受給者生年月日.Text = サービス受給者BindingSource.Current("生年月日").ToString
             btnサービス受給者年齢変換_Click(sender, e)
 
 
@@ -265,6 +266,7 @@ Partial Public Class 登録
                 Next
             End If
 
+            txt受給者生年月日.Text = サービス受給者BindingSource.Current("生年月日").ToString
             btnサービス受給者年齢変換_Click(sender, e)
 
 
