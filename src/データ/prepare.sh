@@ -21,5 +21,6 @@ for t in 週間シフト表 実施計画表 実施記録兼確認書; do
     if [ -f "$data/$t.xltx" ]; then cp "$data/$t.xltx" "$app/"; fi
 done
 cp "$data/temp1.csv" "$folder/C:/Windows/temp/temp1.csv"
-# Mono's File.Exists does not map a relative C:\ path; a link under the literal name answers for the cache file.
-ln -sfn C:/Windows/temp/Zip.txt "$folder/C:\\Windows\\temp\\Zip.txt"
+# Mono's File.Exists does not map a relative C:\ path but sees the literal name, even as a dangling link: so the cache
+# file lives under its literal name, and C:/Windows/temp/Zip.txt links to it.
+ln -sfn '../../../C:\Windows\temp\Zip.txt' "$folder/C:/Windows/temp/Zip.txt"
