@@ -40,7 +40,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 4, 1)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
@@ -55,7 +55,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 4, 2)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
@@ -78,7 +78,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 5, 1)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
@@ -93,7 +93,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 5, 2)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
@@ -122,7 +122,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 4, 1)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
@@ -137,7 +137,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 4, 2)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
@@ -157,7 +157,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 5, 1)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
@@ -172,7 +172,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 5, 2)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
@@ -200,7 +200,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 4, 1)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
@@ -215,7 +215,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 4, 2)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
@@ -235,7 +235,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 5, 1)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
@@ -250,7 +250,7 @@ Partial Public Class 登録
                         txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
 
                     ElseIf Month(Now) >= Val(Mid(txt受給者生年月日.Text, 5, 2)) Then
-                        If Date.Today < county Then
+                        If Date.Today < county.AddYears(DateDiff("yyyy", county, Now)) Then
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now) - 1
                         Else
                             txt利用者年齢.Text = DateDiff("yyyy", county, Now)
