@@ -67,7 +67,7 @@ Partial Module 帳票作成
                 ' Column 57 shows the working hours as "start ～ end" in the short time format of
                 ' the current culture. The call is late bound, so a null start or end raises an
                 ' error that is skipped, and the cell stays empty.
-                .Cells(5 + N, 57) = dt月.Rows(N)("勤務時間開始").ToShortTimeString & " ～ " & dt月.Rows(N)("勤務時間終了").ToShortTimeString
+                .Cells(5 + N, 57) = CDate(dt月.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt月.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
             ' The Excel instance was started here and holds only this workbook, so Worksheets(1)
@@ -92,7 +92,7 @@ Partial Module 帳票作成
             Next
 
             For N As Integer = 0 To dt火.Rows.Count - 1
-                .Cells(5 + サービス実施者数月 + N, 57) = dt火.Rows(N)("勤務時間開始").ToShortTimeString & " ～ " & dt火.Rows(N)("勤務時間終了").ToShortTimeString
+                .Cells(5 + サービス実施者数月 + N, 57) = CDate(dt火.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt火.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 - 1, 2)).Merge()
@@ -111,7 +111,7 @@ Partial Module 帳票作成
             Next
 
             For N As Integer = 0 To dt水.Rows.Count - 1
-                .Cells(5 + サービス実施者数月 + サービス実施者数火 + N, 57) = dt水.Rows(N)("勤務時間開始").ToShortTimeString & " ～ " & dt水.Rows(N)("勤務時間終了").ToShortTimeString
+                .Cells(5 + サービス実施者数月 + サービス実施者数火 + N, 57) = CDate(dt水.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt水.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 - 1, 2)).Merge()
@@ -136,7 +136,7 @@ Partial Module 帳票作成
             Next
 
             For N As Integer = 0 To dt木曜出勤.Rows.Count - 1
-                .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + N, 57) = dt木曜出勤.Rows(N)("勤務時間開始").ToShortTimeString & " ～ " & dt木曜出勤.Rows(N)("勤務時間終了").ToShortTimeString
+                .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + N, 57) = CDate(dt木曜出勤.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt木曜出勤.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 - 1, 2)).Merge()
@@ -159,7 +159,7 @@ Partial Module 帳票作成
             Next
 
             For N As Integer = 0 To dt金曜出勤.Rows.Count - 1
-                .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + N, 57) = dt金曜出勤.Rows(N)("勤務時間開始").ToShortTimeString & " ～ " & dt金曜出勤.Rows(N)("勤務時間終了").ToShortTimeString
+                .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + N, 57) = CDate(dt金曜出勤.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt金曜出勤.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 - 1, 2)).Merge()
@@ -182,7 +182,7 @@ Partial Module 帳票作成
             Next
 
             For N As Integer = 0 To dt土曜出勤.Rows.Count - 1
-                .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + N, 57) = dt土曜出勤.Rows(N)("勤務時間開始").ToShortTimeString & " ～ " & dt土曜出勤.Rows(N)("勤務時間終了").ToShortTimeString
+                .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + N, 57) = CDate(dt土曜出勤.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt土曜出勤.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 - 1, 2)).Merge()
@@ -206,7 +206,7 @@ Partial Module 帳票作成
             Next
 
             For N As Integer = 0 To dt日曜出勤.Rows.Count - 1
-                .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 + N, 57) = dt日曜出勤.Rows(N)("勤務時間開始").ToShortTimeString & " ～ " & dt日曜出勤.Rows(N)("勤務時間終了").ToShortTimeString
+                .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 + N, 57) = CDate(dt日曜出勤.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt日曜出勤.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 + サービス実施者数日 - 1, 2)).Merge()
