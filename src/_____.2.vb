@@ -408,6 +408,10 @@ Partial Module 帳票作成
 					.Cells(24 + 57 * kai, 35) = "月"
 				End If
 
+				For idx As Integer = Date.DaysInMonth(Data3.Year, Data3.Month) To 30
+					.Cells(24 + 57 * kai, 5 + idx) = ""
+				Next
+
 				'利用者名
 				.Cells(9 + 57 * kai, 6) = dt.Rows(kai)("氏名")
 				'住所
