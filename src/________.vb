@@ -221,6 +221,7 @@ Partial Public Class 実施記録兼確認書
         da.Fill(dtb)
 
         'テキストボックスに値を表示
+        i = 0
         lbl利用者.Text = dtb.Rows(0).Item("氏名")
         lbl住所.Text = dtb.Rows(0).Item("住所")
         lbl連絡先.Text = dtb.Rows(0).Item("連絡先")
@@ -289,6 +290,7 @@ Partial Public Class 実施記録兼確認書
         da.Fill(dtb)
 
         'テキストボックスに値を表示
+        i = dtb.Rows.Count - 1
         lbl利用者.Text = dtb.Rows(dtb.Rows.Count - 1).Item("氏名")
         lbl住所.Text = dtb.Rows(dtb.Rows.Count - 1).Item("住所")
         lbl連絡先.Text = dtb.Rows(dtb.Rows.Count - 1).Item("連絡先")
