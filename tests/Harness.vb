@@ -52,6 +52,11 @@ Friend Module Harness
         Return Forms.登録
     End Function
 
+    ' Raises a control's event the way Windows Forms does, through its On<Event> method.
+    Sub Fire(c As Control, name As String, e As EventArgs)
+        c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
+    End Sub
+
     ' Runs action and answers each modal window it shows, in turn: a DialogResult answers a message box,
     ' an Action(Of Form) works another dialog. Returns the message boxes' texts.
     Function Answer(action As Action, ParamArray replies() As Object) As List(Of String)

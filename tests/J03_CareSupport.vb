@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' J03: the care-support offices on tab サービス事業者.
 Public Class J03_CareSupport
     <Fact> Public Sub GridAndBoxesShowTheOfficesNewNumberDuplicateAndBlinkPrompt()
@@ -31,10 +29,3 @@ Public Class J03_CareSupport
              End Sub)
     End Sub
 End Class
-
-Friend Module FireEvent
-    ' Raises a control's event the way Windows Forms does, through its On<Event> method.
-    Sub Fire(c As Control, name As String, e As EventArgs)
-        c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})
-    End Sub
-End Module

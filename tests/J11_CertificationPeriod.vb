@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' J11: 認定有効期間 from Calendar1.
 Public Class J11_CertificationPeriod
     <Fact> Public Sub ADayClickWritesTheStartAndTheMonthEnd180DaysLater()
@@ -12,7 +10,7 @@ Public Class J11_CertificationPeriod
                                   c.cbo年.SelectedItem = "2014"
                                   c.cbo月.SelectedItem = "8"
                                   Dim day = c.Controls.OfType(Of Label).First(Function(l) l.Visible AndAlso l.Text = "15")
-                                  GetType(Label).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(day, {EventArgs.Empty})
+                                  Fire(day, "Click", EventArgs.Empty)
                               End Sub, Action(Of Form)))
                  Assert.Equal("H26.08.15", f.txt認定有効期間開始.Text)
                  Assert.Equal("H27.02.28", f.txt認定有効期間終了.Text)

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' J12: the katakana reading of a staff member's or client's name.
 Public Class J12_KanaReading
     <Fact> Public Sub EnterInTheStaffNameAndLeavingTheClientNameWriteTheReading()
@@ -7,7 +5,7 @@ Public Class J12_KanaReading
                  Dim f = Start()
                  f.TabControl1.SelectedIndex = 1
                  f.txt実施者氏名.Text = "佐藤花子"
-                 GetType(TextBox).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.txt実施者氏名, {New KeyEventArgs(Keys.Enter)})
+                 Fire(f.txt実施者氏名, "KeyDown", New KeyEventArgs(Keys.Enter))
                  Assert.Equal("サトウハナコ", f.txt実施者よみ.Text)
 
                  f.TabControl1.SelectedIndex = 2

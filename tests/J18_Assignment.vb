@@ -18,10 +18,6 @@ Friend Module AssignmentScreen
         Return Query("SELECT 介護スタッフ FROM 割当表 WHERE 利用日=? ORDER BY 番号", day).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()).ToArray()
     End Function
 
-    Sub Raise(c As Control, method As String, e As EventArgs)
-        c.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {e})
-    End Sub
-
     ' 手動割当 as a user does it: the first click (on the client cell) gives the hint and opens the staff list,
     ' then the staff member is chosen, the staff cell selected and 手動割当 clicked again, answered 「はい」.
     Function Reassign(f As 担当割当, row As Integer, staffIndex As Integer) As List(Of String)
@@ -133,7 +129,7 @@ Public Class J23_DeleteAVisit
                  Dim grid = f.サービス受給者DataGridView
                  grid.CurrentCell = grid.Rows(1).Cells(0)
                  grid.Rows(1).Selected = True
-                 Raise(grid, "OnClick", EventArgs.Empty)
+                 Fire(grid, "Click", EventArgs.Empty)
                  Assert.True(f.btn削除.Enabled)
                  Assert.Equal({"選択中のレコードを削除します。" & vbCrLf & "よろしいですか？", "削除しました。"}, Answer(Sub() f.btn削除.PerformClick(), DialogResult.Yes, DialogResult.OK))
                  Assert.Equal({"田中キヨ", "加藤茂", "山口清"}, Column(grid, 0))
@@ -182,18 +178,18 @@ Public Class J25_RouteMapUrl
         OnUi(Sub()
                  Dim f = Open()
                  f.TabControl1.SelectedIndex = 1
-                 Raise(f.tb介護スタッフ別, "OnDoubleClick", EventArgs.Empty)
+                 Fire(f.tb介護スタッフ別, "DoubleClick", EventArgs.Empty)
                  Assert.True(f.txtURL.Visible)
                  Assert.Equal("http://route.example/aoba/mon.html", f.txtURL.Text)
                  f.txtURL.Text = "http://route.example/aoba/mon2.html"
-                 Raise(f.txtURL, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                 Fire(f.txtURL, "KeyDown", New KeyEventArgs(Keys.Enter))
                  Assert.False(f.txtURL.Visible)
                  Assert.Equal("http://route.example/aoba/mon2.html", Query("SELECT URL月 FROM 事業者登録").Rows(0)(0))
                  f.Button1.PerformClick()
                  Assert.Equal("http://route.example/aoba/mon2.html", Opened(1).Last())
-                 Raise(f.LinkLabel1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0)))
+                 Fire(f.LinkLabel1, "LinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0)))
                  Assert.Equal("http://nanapi.jp/27742/", Opened(2).Last())
-                 Raise(f.LinkLabel2, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel2.Links(0)))
+                 Fire(f.LinkLabel2, "LinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel2.Links(0)))
                  Assert.Equal("http://blog.example/entry-0001.html", Opened(3).Last())
                  f.Button2.PerformClick()
                  Assert.True(Forms.訪問先地図.Visible)

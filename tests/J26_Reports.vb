@@ -5,11 +5,7 @@ Imports System.Net.Sockets
 Friend Module ReportTab
     ' 担当者割当へ (on 登録's 利用者 tab), then the 介護スタッフ別 tab with the staff member chosen.
     Function StaffTab(staff As String) As 担当割当
-        Dim r = Start()
-        r.TabControl1.SelectedIndex = 2
-        Answer(Sub() r.btn担当者割当.PerformClick())
-        Dim f = Forms.担当割当
-        Assert.True(f.Visible)
+        Dim f = Open()
         f.TabControl1.SelectedIndex = 1
         f.cbo介護スタッフ.Text = staff
         Return f
@@ -34,10 +30,6 @@ Friend Module ReportTab
         Dim days = Query("SELECT 利用日 FROM 割当表 WHERE 介護スタッフ=? AND 利用者=?", staff, client).Rows.Cast(Of DataRow).Select(Function(r) CStr(r(0))).ToList()
         Return Enumerable.Range(1, Date.DaysInMonth(first.Year, first.Month)).Where(Function(d) days.Contains("日月火水木金土".Substring(first.AddDays(d - 1).DayOfWeek, 1))).ToArray()
     End Function
-
-    Sub RaiseOn(c As Control, method As String)
-        c.GetType().GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {EventArgs.Empty})
-    End Sub
 End Module
 
 Public Class J26_WeeklyShift
@@ -129,9 +121,9 @@ Public Class J29_RecordOnScreen
                  Assert.Equal({"田中キヨ", "東京都文京区小石川5-9-12", "あおば訪問介護ステーション殿", "木村和子", "27", "04"},
                               {shown(), r.lbl住所.Text, r.lbl宛先.Text, r.lbl介護スタッフ.Text, r.lbl年.Text, r.lbl月.Text})
                  Assert.Equal(PlannedDays("H27.04", "木村和子", "田中キヨ"), planned())
-                 RaiseOn(r.lbl実6, "OnClick")
+                 Fire(r.lbl実6, "Click", EventArgs.Empty)
                  Assert.Equal("●", r.lbl実6.Text)
-                 RaiseOn(r.lbl実6, "OnDoubleClick")
+                 Fire(r.lbl実6, "DoubleClick", EventArgs.Empty)
                  Assert.Equal("", r.lbl実6.Text)
                  r.btnNext.PerformClick()
                  Assert.Equal("渡辺正男", shown())
