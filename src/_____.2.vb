@@ -408,7 +408,7 @@ Partial Module 帳票作成
 					.Cells(24 + 57 * kai, 35) = "月"
 				End If
 
-				For idx As Integer = Date.DaysInMonth(Data3.Year, Data3.Month) To 30
+				For idx As Integer = GetLastDay(Data3.Year, Data3.Month).Day To 30
 					.Cells(24 + 57 * kai, 5 + idx) = ""
 				Next
 

@@ -72,12 +72,13 @@ Namespace Global.Microsoft.Office.Interop.Excel
             info.RedirectStandardInput = True
             info.RedirectStandardOutput = True
             info.StandardOutputEncoding = New System.Text.UTF8Encoding(False)
-            Using p As IDisposable = Process.Start(info)
+            Dim p As Object = Process.Start(info)
+            Using CType(p, IDisposable)
                 Dim bytes As Byte() = New System.Text.UTF8Encoding(False).GetBytes(Text)
-                CObj(p).StandardInput.BaseStream.Write(bytes, 0, bytes.Length)
-                CObj(p).StandardInput.Close()
-                Dim reading As String = CObj(p).StandardOutput.ReadToEnd()
-                CObj(p).WaitForExit()
+                p.StandardInput.BaseStream.Write(bytes, 0, bytes.Length)
+                p.StandardInput.Close()
+                Dim reading As String = p.StandardOutput.ReadToEnd()
+                p.WaitForExit()
                 Return reading.TrimEnd(ControlChars.Cr, ControlChars.Lf)
             End Using
         End Function

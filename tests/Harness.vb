@@ -52,6 +52,13 @@ Friend Module Harness
         Return Forms.登録
     End Function
 
+    ' Whole years of age today.
+    Function Age(birth As Date) As String
+        Dim years = Date.Today.Year - birth.Year
+        If Date.Today < birth.AddYears(years) Then years -= 1
+        Return years.ToString()
+    End Function
+
     ' Raises a control's event the way Windows Forms does, through its On<Event> method.
     Sub Fire(c As Control, name As String, e As EventArgs)
         c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance, Nothing, {e.GetType()}, Nothing).Invoke(c, {e})

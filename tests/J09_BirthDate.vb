@@ -12,13 +12,6 @@ Public Class J09_BirthDate
                End Sub
     End Function
 
-    ' Whole years of age today.
-    Function Age(birth As Date) As String
-        Dim years = Date.Today.Year - birth.Year
-        If Date.Today < birth.AddYears(years) Then years -= 1
-        Return years.ToString()
-    End Function
-
     ' A Showa date as the program writes it, e.g. 1966/12/15 → S41.12.15.
     Function Showa(d As Date) As String
         Return "S" & (d.Year - 1925).ToString("00") & d.ToString(".MM.dd")
