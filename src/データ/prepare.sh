@@ -17,9 +17,7 @@ make_db() {
 make_db h21fy.sql "$app/わりあてーる体験版_H21FY_.mdb"
 make_db h27fyrev.sql "$app/介護給付費単位数等サービスコード_H27FYRev.mdb"
 
-for t in 週間シフト表 実施計画表 実施記録兼確認書; do
-    if [ -f "$data/$t.xltx" ]; then cp "$data/$t.xltx" "$app/"; fi
-done
+cp "$data"/*.xltx "$app/"
 cp "$data/temp1.csv" "$folder/C:/Windows/temp/temp1.csv"
 # Mono's File.Exists does not map a relative C:\ path but sees the literal name, even as a dangling link: so the cache
 # file lives under its literal name, and C:/Windows/temp/Zip.txt links to it.

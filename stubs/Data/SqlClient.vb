@@ -90,7 +90,6 @@ Namespace Global.System.Data.SqlClient
             Select Case CStr(args(0)).ToLowerInvariant()
                 Case "day" : d = d.AddDays(CDbl(args(1)))
                 Case "month" : d = d.AddMonths(CInt(args(1)))
-                Case "year" : d = d.AddYears(CInt(args(1)))
             End Select
             Return SqlCommand.ToText(d)
         End Function
@@ -101,10 +100,7 @@ Namespace Global.System.Data.SqlClient
         Inherits SqliteFunction
 
         Public Overrides Function Invoke(args() As Object) As Object
-            Select Case CStr(args(0)).ToLowerInvariant()
-                Case "date" : Return SqlCommand.ToText(SqlCommand.ToDate(args(1)).Date)
-                Case "datetime" : Return SqlCommand.ToText(SqlCommand.ToDate(args(1)))
-            End Select
+            If CStr(args(0)).ToLowerInvariant() = "date" Then Return SqlCommand.ToText(SqlCommand.ToDate(args(1)).Date)
             Return Convert.ToString(args(1), CultureInfo.InvariantCulture)
         End Function
     End Class
