@@ -72,9 +72,7 @@ Partial Public Class 担当割当
                 For a = 0 To At.Rows.Count - 1
                     cboサービス実施者.Items.Add(At.Rows(a)("氏名").ToString)
                 Next
-                ' If no caregiver works that day, Items is empty and setting SelectedIndex to 0
-                ' throws ArgumentOutOfRangeException.
-                cboサービス実施者.SelectedIndex = 0
+                If cboサービス実施者.Items.Count > 0 Then cboサービス実施者.SelectedIndex = 0
                 Bx = New OleDbDataAdapter("SELECT 割当表.利用者, 割当表.サービス内容, 割当表.開始, 割当表.終了, 割当表.介護スタッフ, 割当表.利用日 FROM 割当表 WHERE 割当表.利用日='月' ORDER BY 割当表.開始; ", cn)
                 Bt = New DataTable
                 Bx.Fill(Bt)
@@ -98,7 +96,7 @@ Partial Public Class 担当割当
                 For c = 0 To Ct.Rows.Count - 1
                     cboサービス実施者.Items.Add(Ct.Rows(c)("氏名").ToString)
                 Next
-                cboサービス実施者.SelectedIndex = 0
+                If cboサービス実施者.Items.Count > 0 Then cboサービス実施者.SelectedIndex = 0
                 Dx = New OleDbDataAdapter("SELECT 割当表.利用者, 割当表.サービス内容, 割当表.開始, 割当表.終了, 割当表.介護スタッフ, 割当表.利用日 FROM 割当表 WHERE 割当表.利用日='火' ORDER BY 割当表.開始; ", cn)
                 Dt = New DataTable
                 Dx.Fill(Dt)
@@ -121,7 +119,7 @@ Partial Public Class 担当割当
                 For e1 = 0 To Et.Rows.Count - 1
                     cboサービス実施者.Items.Add(Et.Rows(e1)("氏名").ToString)
                 Next
-                cboサービス実施者.SelectedIndex = 0
+                If cboサービス実施者.Items.Count > 0 Then cboサービス実施者.SelectedIndex = 0
                 Fx = New OleDbDataAdapter("SELECT 割当表.利用者, 割当表.サービス内容, 割当表.開始, 割当表.終了, 割当表.介護スタッフ, 割当表.利用日 FROM 割当表 WHERE 割当表.利用日='水' ORDER BY 割当表.開始; ", cn)
                 Ft = New DataTable
                 Fx.Fill(Ft)
@@ -144,7 +142,7 @@ Partial Public Class 担当割当
                 For g1 = 0 To gt.Rows.Count - 1
                     cboサービス実施者.Items.Add(gt.Rows(g1)("氏名").ToString)
                 Next
-                cboサービス実施者.SelectedIndex = 0
+                If cboサービス実施者.Items.Count > 0 Then cboサービス実施者.SelectedIndex = 0
                 Dim Hx As OleDbDataAdapter = New OleDbDataAdapter("SELECT 割当表.利用者, 割当表.サービス内容, 割当表.開始, 割当表.終了, 割当表.介護スタッフ, 割当表.利用日 FROM 割当表 WHERE 割当表.利用日='木' ORDER BY 割当表.開始; ", cn)
                 Dim Ht As DataTable = New DataTable
                 Hx.Fill(Ht)
@@ -167,7 +165,7 @@ Partial Public Class 担当割当
                 For i = 0 To It.Rows.Count - 1
                     cboサービス実施者.Items.Add(It.Rows(i)("氏名").ToString)
                 Next
-                cboサービス実施者.SelectedIndex = 0
+                If cboサービス実施者.Items.Count > 0 Then cboサービス実施者.SelectedIndex = 0
                 Dim Jx As OleDbDataAdapter = New OleDbDataAdapter("SELECT 割当表.利用者, 割当表.サービス内容, 割当表.開始, 割当表.終了, 割当表.介護スタッフ, 割当表.利用日 FROM 割当表 WHERE 割当表.利用日='金' ORDER BY 割当表.開始; ", cn)
                 Dim Jt As DataTable = New DataTable
                 Jx.Fill(Jt)
@@ -190,7 +188,7 @@ Partial Public Class 担当割当
                 For k = 0 To Kt.Rows.Count - 1
                     cboサービス実施者.Items.Add(Kt.Rows(k)("氏名").ToString)
                 Next
-                cboサービス実施者.SelectedIndex = 0
+                If cboサービス実施者.Items.Count > 0 Then cboサービス実施者.SelectedIndex = 0
                 Dim Lx As OleDbDataAdapter = New OleDbDataAdapter("SELECT 割当表.利用者, 割当表.サービス内容, 割当表.開始, 割当表.終了, 割当表.介護スタッフ, 割当表.利用日 FROM 割当表 WHERE 割当表.利用日='土' ORDER BY 割当表.開始; ", cn)
                 Dim Lt As DataTable = New DataTable
                 Lx.Fill(Lt)
@@ -213,7 +211,7 @@ Partial Public Class 担当割当
                 For m = 0 To Mt.Rows.Count - 1
                     cboサービス実施者.Items.Add(Mt.Rows(m)("氏名").ToString)
                 Next
-                cboサービス実施者.SelectedIndex = 0
+                If cboサービス実施者.Items.Count > 0 Then cboサービス実施者.SelectedIndex = 0
                 Dim Nx As OleDbDataAdapter = New OleDbDataAdapter("SELECT 割当表.利用者, 割当表.サービス内容, 割当表.開始, 割当表.終了, 割当表.介護スタッフ, 割当表.利用日 FROM 割当表 WHERE 割当表.利用日='日' ORDER BY 割当表.開始; ", cn)
                 Dim Nt As DataTable = New DataTable
                 Nx.Fill(Nt)

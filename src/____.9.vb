@@ -40,9 +40,7 @@ Partial Public Class 担当割当
                 For i As Integer = 0 To dataTable11.Rows.Count - 1
                     cbo介護スタッフ.Items.Add(dataTable11.Rows(i).Item("氏名").ToString)
                 Next
-                ' Assumes at least one staff member works this day; with an empty result, setting
-                ' index 0 throws.
-                cbo介護スタッフ.SelectedIndex = 0 'コンボボックス内の初期選択
+                If cbo介護スタッフ.Items.Count > 0 Then cbo介護スタッフ.SelectedIndex = 0 'コンボボックス内の初期選択
                 'URLの表示
                 Me.txtURL.Text = dataTable0.Rows((0)).Item("URL月")
                 'NULL値なら説明テキストとテキストボックス表示、値が入っていれば非表示とする
@@ -69,7 +67,7 @@ Partial Public Class 担当割当
                 For i As Integer = 0 To dataTable12.Rows.Count - 1
                     cbo介護スタッフ.Items.Add(dataTable12.Rows(i).Item("氏名").ToString)
                 Next
-                cbo介護スタッフ.SelectedIndex = 0
+                If cbo介護スタッフ.Items.Count > 0 Then cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
                 Me.txtURL.Text = dataTable0.Rows((0)).Item("URL火")
                 If Me.txtURL.Text <> "" Then
@@ -90,7 +88,7 @@ Partial Public Class 担当割当
                 For i As Integer = 0 To dataTable13.Rows.Count - 1
                     cbo介護スタッフ.Items.Add(dataTable13.Rows(i).Item("氏名").ToString)
                 Next
-                cbo介護スタッフ.SelectedIndex = 0
+                If cbo介護スタッフ.Items.Count > 0 Then cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
                 Me.txtURL.Text = dataTable0.Rows((0)).Item("URL水")
                 If Me.txtURL.Text <> "" Then
@@ -111,7 +109,7 @@ Partial Public Class 担当割当
                 For i As Integer = 0 To dataTable14.Rows.Count - 1
                     cbo介護スタッフ.Items.Add(dataTable14.Rows(i).Item("氏名").ToString)
                 Next
-                cbo介護スタッフ.SelectedIndex = 0
+                If cbo介護スタッフ.Items.Count > 0 Then cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
                 Me.txtURL.Text = dataTable0.Rows((0)).Item("URL木")
                 If Me.txtURL.Text <> "" Then
@@ -132,7 +130,7 @@ Partial Public Class 担当割当
                 For i As Integer = 0 To dataTable15.Rows.Count - 1
                     cbo介護スタッフ.Items.Add(dataTable15.Rows(i).Item("氏名").ToString)
                 Next
-                cbo介護スタッフ.SelectedIndex = 0
+                If cbo介護スタッフ.Items.Count > 0 Then cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
                 Me.txtURL.Text = dataTable0.Rows((0)).Item("URL金")
                 If Me.txtURL.Text <> "" Then
@@ -153,7 +151,7 @@ Partial Public Class 担当割当
                 For i As Integer = 0 To dataTable6.Rows.Count - 1
                     cbo介護スタッフ.Items.Add(dataTable6.Rows(i).Item("氏名").ToString)
                 Next
-                cbo介護スタッフ.SelectedIndex = 0
+                If cbo介護スタッフ.Items.Count > 0 Then cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
                 Me.txtURL.Text = dataTable0.Rows((0)).Item("URL土")
                 If Me.txtURL.Text <> "" Then
@@ -174,7 +172,7 @@ Partial Public Class 担当割当
                 For i As Integer = 0 To dataTable7.Rows.Count - 1
                     cbo介護スタッフ.Items.Add(dataTable7.Rows(i).Item("氏名").ToString)
                 Next
-                cbo介護スタッフ.SelectedIndex = 0
+                If cbo介護スタッフ.Items.Count > 0 Then cbo介護スタッフ.SelectedIndex = 0
                 'URLの表示
                 Me.txtURL.Text = dataTable0.Rows((0)).Item("URL日")
                 If Me.txtURL.Text <> "" Then

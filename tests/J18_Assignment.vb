@@ -47,6 +47,17 @@ Public Class J18_VisitsOfAWeekday
                  Assert.Equal({"小林健二", "松本由紀"}, f.cboサービス実施者.Items.Cast(Of String))
              End Sub)
     End Sub
+    ' Nobody works on Sunday here.
+    <Fact> Public Sub AWeekdayNobodyWorksListsItsVisitsWithAnEmptyStaffList()
+        OnUi(Sub()
+                 Query("UPDATE サービス実施者 SET 出勤日日=0")
+                 Dim f = Open()
+                 f.cbo曜日0.SelectedItem = "日"
+                 Assert.Equal({"伊藤ハル", "加藤茂", "山口清"}, Column(f.サービス受給者DataGridView, 0))
+                 Assert.Empty(f.cboサービス実施者.Items)
+                 Assert.Empty(f.cbo介護スタッフ.Items)
+             End Sub)
+    End Sub
 End Class
 
 Public Class J19_AutomaticAssignment
