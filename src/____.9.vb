@@ -287,9 +287,7 @@ Partial Public Class 担当割当
                 ' OLE DB binds ? placeholders by position, so the parameters must be added in the
                 ' order 利用者, then 利用日; their names are ignored.
                 Dim sql As New OleDbCommand("DELETE FROM 割当表 WHERE 利用者=? AND 利用日=?", con)
-                ' Uses the value of the current cell, so the match on 利用者 only holds when the
-                ' current cell is in the 利用者 column.
-                sql.Parameters.AddWithValue("@利用者", Convert.ToString(サービス受給者DataGridView.CurrentCell.Value))
+                sql.Parameters.AddWithValue("@利用者", Convert.ToString(サービス受給者DataGridView.Rows(n).Cells(0).Value))
                 ' The day comes from cbo曜日0, the same combo RefreshData filters on, so the delete
                 ' targets the rows that are on screen.
                 sql.Parameters.AddWithValue("@利用日", cbo曜日0.Text)

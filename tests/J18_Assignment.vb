@@ -138,7 +138,7 @@ Public Class J23_DeleteAVisit
         OnUi(Sub()
                  Dim f = Open()
                  Dim grid = f.サービス受給者DataGridView
-                 grid.CurrentCell = grid.Rows(1).Cells(0)
+                 grid.CurrentCell = grid.Rows(1).Cells(1)
                  grid.Rows(1).Selected = True
                  Fire(grid, "Click", EventArgs.Empty)
                  Assert.True(f.btn削除.Enabled)
