@@ -45,14 +45,12 @@ Partial Public Class 担当割当
                 Me.txtURL.Text = dataTable0.Rows((0)).Item("URL月")
                 'NULL値なら説明テキストとテキストボックス表示、値が入っていれば非表示とする
                 If Me.txtURL.Text <> "" Then
-                    ' When a URL is stored, Button1 keeps whatever enabled state it already had.
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
+                    Me.Button1.Enabled = True
                 Else
                     Me.Label7.Visible = True
                     Me.txtURL.Visible = True
-                    ' Button1 stays disabled until a non-empty URL is saved through
-                    ' txtURL_LostFocus.
                     Me.Button1.Enabled = False
                 End If
 
@@ -73,6 +71,7 @@ Partial Public Class 担当割当
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
+                    Me.Button1.Enabled = True
                 Else
                     Me.Label7.Visible = True
                     Me.txtURL.Visible = True
@@ -94,6 +93,7 @@ Partial Public Class 担当割当
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
+                    Me.Button1.Enabled = True
                 Else
                     Me.Label7.Visible = True
                     Me.txtURL.Visible = True
@@ -115,6 +115,7 @@ Partial Public Class 担当割当
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
+                    Me.Button1.Enabled = True
                 Else
                     Me.Label7.Visible = True
                     Me.txtURL.Visible = True
@@ -136,6 +137,7 @@ Partial Public Class 担当割当
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
+                    Me.Button1.Enabled = True
                 Else
                     Me.Label7.Visible = True
                     Me.txtURL.Visible = True
@@ -157,6 +159,7 @@ Partial Public Class 担当割当
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
+                    Me.Button1.Enabled = True
                 Else
                     Me.Label7.Visible = True
                     Me.txtURL.Visible = True
@@ -178,6 +181,7 @@ Partial Public Class 担当割当
                 If Me.txtURL.Text <> "" Then
                     Me.Label7.Visible = False
                     Me.txtURL.Visible = False
+                    Me.Button1.Enabled = True
                 Else
                     Me.Label7.Visible = True
                     Me.txtURL.Visible = True

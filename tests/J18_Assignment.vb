@@ -47,6 +47,7 @@ Public Class J18_VisitsOfAWeekday
                  Assert.Equal({"小林健二", "松本由紀"}, f.cboサービス実施者.Items.Cast(Of String))
              End Sub)
     End Sub
+
     ' Nobody works on Sunday here.
     <Fact> Public Sub AWeekdayNobodyWorksListsItsVisitsWithAnEmptyStaffList()
         OnUi(Sub()
@@ -204,6 +205,19 @@ Public Class J25_RouteMapUrl
                  Assert.Equal("http://blog.example/entry-0001.html", Opened(3).Last())
                  f.Button2.PerformClick()
                  Assert.True(Forms.訪問先地図.Visible)
+             End Sub)
+    End Sub
+
+    ' 金 has no URL stored, 土 has one.
+    <Fact> Public Sub OpensTheUrlOfADayChosenAfterADayWithout()
+        OnUi(Sub()
+                 Query("UPDATE 事業者登録 SET URL金=''")
+                 Dim f = Open()
+                 f.TabControl1.SelectedIndex = 1
+                 f.cbo曜日1.SelectedItem = "金"
+                 f.cbo曜日1.SelectedItem = "土"
+                 f.Button1.PerformClick()
+                 Assert.Equal("http://route.example/aoba/sat.html", Opened(1).Last())
              End Sub)
     End Sub
 End Class
