@@ -256,7 +256,7 @@ Partial Public Class 実施記録兼確認書
         ' At row 0 the check below fails and the labels stay as they are, but i still drops below
         ' zero.
         i = i - 1
-        If i >= 0 Then
+        If i <= dtb.Rows.Count - 1 And i >= 0 Then
             lbl利用者.Text = dtb.Rows(i).Item("氏名")
             lbl住所.Text = dtb.Rows(i).Item("住所")
             lbl連絡先.Text = dtb.Rows(i).Item("連絡先")

@@ -137,6 +137,11 @@ Public Class J29_RecordOnScreen
                  Assert.Equal("田中キヨ", shown())
                  r.btnNext.PerformClick()
                  Assert.Equal("渡辺正男", shown())
+                 r.btnLast.PerformClick()
+                 r.btnNext.PerformClick()
+                 r.btnNext.PerformClick()
+                 r.btnPrevious.PerformClick()
+                 Assert.Equal("山口清", shown())
              End Sub)
     End Sub
 
