@@ -103,22 +103,24 @@ Partial Public Class 登録
         Dim dt As New DataTable
 
         da.Fill(dt) '行の取得
-        ' Lengths other than 2, 3 or 4 leave txt連絡先 unchanged; dt(0) needs at least one matching
-        ' row.
-        If Len(dt.Rows(0).Item("SIGAI").ToString) = 4 Then
-            txt連絡先.Text = dt.Rows(0).Item("SIGAI").ToString
-        End If
+        ' Lengths other than 2, 3 or 4 leave txt連絡先 unchanged, and so does a code with no
+        ' matching row.
+        If dt.Rows.Count > 0 Then
+            If Len(dt.Rows(0).Item("SIGAI").ToString) = 4 Then
+                txt連絡先.Text = dt.Rows(0).Item("SIGAI").ToString
+            End If
 
-        If Len(dt.Rows(0).Item("SIGAI").ToString) = 3 Then
-            txt連絡先.Text = "  " & dt.Rows(0).Item("SIGAI").ToString
-        End If
+            If Len(dt.Rows(0).Item("SIGAI").ToString) = 3 Then
+                txt連絡先.Text = "  " & dt.Rows(0).Item("SIGAI").ToString
+            End If
 
-        If Len(dt.Rows(0).Item("SIGAI").ToString) = 4 Then
-            txt連絡先.Text = dt.Rows(0).Item("SIGAI").ToString
-        End If
+            If Len(dt.Rows(0).Item("SIGAI").ToString) = 4 Then
+                txt連絡先.Text = dt.Rows(0).Item("SIGAI").ToString
+            End If
 
-        If Len(dt.Rows(0).Item("SIGAI").ToString) = 2 Then
-            txt連絡先.Text = "  " & dt.Rows(0).Item("SIGAI").ToString
+            If Len(dt.Rows(0).Item("SIGAI").ToString) = 2 Then
+                txt連絡先.Text = "  " & dt.Rows(0).Item("SIGAI").ToString
+            End If
         End If
 
         f.Close()

@@ -45,4 +45,17 @@ Public Class J08_PostalCode
                  Assert.Equal("東京都文京区白山", f.txt住所.Text)
              End Sub)
     End Sub
+
+    ' Item 4: a code with no ZIPJIS row fills the client's address and leaves the phone, as on the other panels.
+    <Fact> Public Sub TheClientButtonKeepsThePhoneForACodeWithoutAZipjisRow()
+        OnUi(Sub()
+                 Dim f = Start()
+                 f.TabControl1.SelectedIndex = 2
+                 Dim phone = f.txt連絡先.Text
+                 f.txt受給者郵便番号.Text = "112-0000"
+                 f.btnサービス受給者郵便番号変換.PerformClick()
+                 Assert.Equal("東京都文京区", f.txt住所.Text)
+                 Assert.Equal(phone, f.txt連絡先.Text)
+             End Sub)
+    End Sub
 End Class
