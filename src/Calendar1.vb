@@ -47,10 +47,12 @@ Public Class Calendar1
 
         '前月ボタン
         lblPrevMonth.Cursor = Cursors.PanWest
+        RemoveHandler lblPrevMonth.Click, AddressOf lblPrevMonth_Click
         AddHandler lblPrevMonth.Click, AddressOf lblPrevMonth_Click
 
         '次月ボタン
         lblNextMonth.Cursor = Cursors.PanEast
+        RemoveHandler lblNextMonth.Click, AddressOf lblNextMonth_Click
         AddHandler lblNextMonth.Click, AddressOf lblNextMonth_Click
 
         '曜日
