@@ -196,3 +196,29 @@ Public Class J25_RouteMapUrl
              End Sub)
     End Sub
 End Class
+
+' Issue 9 on rows of the test's own: 佐藤一郎 works 水 and 木 from 7:30 and has no visit; on 水 伊藤ハル (8:30–9:10)
+' and 山口清 (15:30–16:30) get visits with no staff yet, and 加藤茂's visit moves to 9:20–10:20 (Query runs the SQL
+' on the run folder's database before the screen opens).
+Public Class J18_J25_OwnStaffAndVisits
+    Shared Function OpenWithOwnRows() As 担当割当
+        Query("INSERT INTO サービス実施者 (氏名, 実施年月, 勤務時間開始, 勤務時間終了, 出勤日水, 出勤日木) VALUES ('佐藤一郎', 'H27.04', '07:30:00', '16:00', 1, 1);" &
+              "UPDATE 割当表 SET 開始='09:20:00', 終了='10:20:00' WHERE 利用者='加藤茂' AND 利用日='水';" &
+              "INSERT INTO 割当表 VALUES (3, '伊藤ハル', '身体介護１', '08:30:00', '09:10:00', NULL, '水', 'H27.04'), (6, '山口清', '身体介護２', '15:30:00', '16:30:00', NULL, '水', 'H27.04')")
+        Return Open()
+    End Function
+
+    ' 佐藤一郎 works 木 but has no visit: no status sentence, and the screen goes on.
+    <Fact> Public Sub J24_AWorkingStaffMemberWithoutVisits()
+        OnUi(Sub()
+                 Dim f = OpenWithOwnRows()
+                 f.TabControl1.SelectedIndex = 1
+                 f.cbo曜日1.SelectedItem = "木"
+                 f.cbo介護スタッフ.SelectedItem = "佐藤一郎"
+                 Assert.Equal("", f.txtステータス.Text)
+                 Assert.Empty(Column(f.DataGridView1, 0))
+                 f.cbo介護スタッフ.SelectedItem = "木村和子"
+                 Assert.Equal({"渡辺正男"}, Column(f.DataGridView1, 0))
+             End Sub)
+    End Sub
+End Class
