@@ -53,9 +53,9 @@ Partial Public Class 担当割当
             Dim AutoDtstaff As New DataTable
             AutoAdpstaff.Fill(AutoDtstaff)
             ' The first N visits by start time go one each to the N staff, in order of their
-            ' working-hours start, so the earliest starter gets the earliest visit. Rows(num) must
-            ' exist for every staff index, so the day needs at least as many visits as staff.
-            For num As Integer = 0 To AutoDtstaff.Rows.Count - 1
+            ' working-hours start, so the earliest starter gets the earliest visit. Staff beyond
+            ' the day's visits get none.
+            For num As Integer = 0 To Math.Min(AutoDtstaff.Rows.Count, サービス受給者DataGridView.Rows.Count) - 1
                 サービス受給者DataGridView.Rows(num).Cells(4).Value = AutoDtstaff.Rows(num)("氏名").ToString
             Next
 
@@ -140,7 +140,7 @@ Partial Public Class 担当割当
 
             Dim AutoDtstaff As New DataTable
             AutoAdpstaff.Fill(AutoDtstaff)
-            For num As Integer = 0 To AutoDtstaff.Rows.Count - 1
+            For num As Integer = 0 To Math.Min(AutoDtstaff.Rows.Count, サービス受給者DataGridView.Rows.Count) - 1
                 サービス受給者DataGridView.Rows(num).Cells(4).Value = AutoDtstaff.Rows(num)("氏名").ToString
             Next
 
@@ -204,7 +204,7 @@ Partial Public Class 担当割当
 
             Dim AutoDtstaff As New DataTable
             AutoAdpstaff.Fill(AutoDtstaff)
-            For num As Integer = 0 To AutoDtstaff.Rows.Count - 1
+            For num As Integer = 0 To Math.Min(AutoDtstaff.Rows.Count, サービス受給者DataGridView.Rows.Count) - 1
                 サービス受給者DataGridView.Rows(num).Cells(4).Value = AutoDtstaff.Rows(num)("氏名").ToString
             Next
 
@@ -268,7 +268,7 @@ Partial Public Class 担当割当
 
             Dim AutoDtstaff As New DataTable
             AutoAdpstaff.Fill(AutoDtstaff)
-            For num As Integer = 0 To AutoDtstaff.Rows.Count - 1
+            For num As Integer = 0 To Math.Min(AutoDtstaff.Rows.Count, サービス受給者DataGridView.Rows.Count) - 1
                 サービス受給者DataGridView.Rows(num).Cells(4).Value = AutoDtstaff.Rows(num)("氏名").ToString
             Next
 
@@ -331,7 +331,7 @@ Partial Public Class 担当割当
 
             Dim AutoDtstaff As New DataTable
             AutoAdpstaff.Fill(AutoDtstaff)
-            For num As Integer = 0 To AutoDtstaff.Rows.Count - 1
+            For num As Integer = 0 To Math.Min(AutoDtstaff.Rows.Count, サービス受給者DataGridView.Rows.Count) - 1
                 サービス受給者DataGridView.Rows(num).Cells(4).Value = AutoDtstaff.Rows(num)("氏名").ToString
             Next
 
@@ -394,7 +394,7 @@ Partial Public Class 担当割当
 
             Dim AutoDtstaff As New DataTable
             AutoAdpstaff.Fill(AutoDtstaff)
-            For num As Integer = 0 To AutoDtstaff.Rows.Count - 1
+            For num As Integer = 0 To Math.Min(AutoDtstaff.Rows.Count, サービス受給者DataGridView.Rows.Count) - 1
                 サービス受給者DataGridView.Rows(num).Cells(4).Value = AutoDtstaff.Rows(num)("氏名").ToString
             Next
 
@@ -457,7 +457,7 @@ Partial Public Class 担当割当
 
             Dim AutoDtstaff As New DataTable
             AutoAdpstaff.Fill(AutoDtstaff)
-            For num As Integer = 0 To AutoDtstaff.Rows.Count - 1
+            For num As Integer = 0 To Math.Min(AutoDtstaff.Rows.Count, サービス受給者DataGridView.Rows.Count) - 1
                 サービス受給者DataGridView.Rows(num).Cells(4).Value = AutoDtstaff.Rows(num)("氏名").ToString
             Next
 

@@ -208,6 +208,17 @@ Public Class J18_J25_OwnStaffAndVisits
         Return Open()
     End Function
 
+    ' 木 has 4 working staff and 3 visits: each visit gets its staff in order, 松本由紀 none.
+    <Fact> Public Sub J19_MoreWorkingStaffThanVisits()
+        OnUi(Sub()
+                 Dim f = OpenWithOwnRows()
+                 f.cbo曜日0.SelectedItem = "木"
+                 f.btn自動割当.PerformClick()
+                 Assert.Equal({"佐藤一郎", "木村和子", "小林健二"}, Column(f.サービス受給者DataGridView, 4))
+                 Assert.Equal({"佐藤一郎", "木村和子", "小林健二"}, Staff("木"))
+             End Sub)
+    End Sub
+
     ' 佐藤一郎 works 木 but has no visit: no status sentence, and the screen goes on.
     <Fact> Public Sub J24_AWorkingStaffMemberWithoutVisits()
         OnUi(Sub()
