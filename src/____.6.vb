@@ -11,7 +11,7 @@ Partial Public Class 担当割当
         Dim t担当AccessConnection = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
         ' Only the row count of this table is read below, as the row offset for the end time in
         ' the single-visit check.
-        Dim t担当oledbad9 = New System.Data.OleDb.OleDbDataAdapter("SELECT 氏名 FROM サービス実施者 WHERE 出勤日日=True ORDER BY 勤務時間開始 ; ", t担当AccessConnection)
+        Dim t担当oledbad9 = New System.Data.OleDb.OleDbDataAdapter("SELECT 氏名 FROM サービス実施者 WHERE 出勤日" & cbo曜日0.Text & "=True ORDER BY 勤務時間開始 ; ", t担当AccessConnection)
         Dim t担当dataTable9 = New System.Data.DataTable
         ' Fill opens and closes a closed connection by itself, so it can run before Open. The
         ' weekday adapters below then use the connection that stays open.

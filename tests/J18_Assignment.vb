@@ -219,6 +219,16 @@ Public Class J18_J25_OwnStaffAndVisits
              End Sub)
     End Sub
 
+    ' 水 opens first (佐藤一郎 starts earliest) with 伊藤ハル's empty staff cell on top: 木村和子 ends her at 9:30 with
+    ' the travel minutes, before 山口清's 15:30, the visit after 水's 3 working staff (加藤茂's 9:20 is after 日's 2).
+    <Fact> Public Sub J21_EmptyFirstStaffCellUsesTheChosenDaysStaff()
+        OnUi(Sub()
+                 Dim f = OpenWithOwnRows()
+                 Assert.Equal("水", f.cbo曜日0.Text)
+                 Assert.Equal({"木村和子さんは､伊藤ハルさんに対し、就業可能です。"}, Answer(Sub() f.btn就業チェック.PerformClick()))
+             End Sub)
+    End Sub
+
     ' 佐藤一郎 works 木 but has no visit: no status sentence, and the screen goes on.
     <Fact> Public Sub J24_AWorkingStaffMemberWithoutVisits()
         OnUi(Sub()
