@@ -221,3 +221,50 @@ Public Class J25_RouteMapUrl
              End Sub)
     End Sub
 End Class
+
+' Issue 9 on rows of the test's own: 佐藤一郎 works 水 and 木 from 7:30 and has no visit; on 水 伊藤ハル (8:30–9:10)
+' and 山口清 (15:30–16:30) get visits with no staff yet, and 加藤茂's visit moves to 9:20–10:20 (Query runs the SQL
+' on the run folder's database before the screen opens).
+Public Class J18_J25_OwnStaffAndVisits
+    Shared Function OpenWithOwnRows() As 担当割当
+        Query("INSERT INTO サービス実施者 (氏名, 実施年月, 勤務時間開始, 勤務時間終了, 出勤日水, 出勤日木) VALUES ('佐藤一郎', 'H27.04', '07:30:00', '16:00', 1, 1);" &
+              "UPDATE 割当表 SET 開始='09:20:00', 終了='10:20:00' WHERE 利用者='加藤茂' AND 利用日='水';" &
+              "INSERT INTO 割当表 VALUES (3, '伊藤ハル', '身体介護１', '08:30:00', '09:10:00', NULL, '水', 'H27.04'), (6, '山口清', '身体介護２', '15:30:00', '16:30:00', NULL, '水', 'H27.04')")
+        Return Open()
+    End Function
+
+    ' 木 has 4 working staff and 3 visits: each visit gets its staff in order, 松本由紀 none.
+    <Fact> Public Sub J19_MoreWorkingStaffThanVisits()
+        OnUi(Sub()
+                 Dim f = OpenWithOwnRows()
+                 f.cbo曜日0.SelectedItem = "木"
+                 f.btn自動割当.PerformClick()
+                 Assert.Equal({"佐藤一郎", "木村和子", "小林健二"}, Column(f.サービス受給者DataGridView, 4))
+                 Assert.Equal({"佐藤一郎", "木村和子", "小林健二"}, Staff("木"))
+             End Sub)
+    End Sub
+
+    ' 水 opens first (佐藤一郎 starts earliest) with 伊藤ハル's empty staff cell on top: 木村和子 ends her at 9:30 with
+    ' the travel minutes, before 山口清's 15:30, the visit after 水's 3 working staff (加藤茂's 9:20 is after 日's 2).
+    <Fact> Public Sub J21_EmptyFirstStaffCellUsesTheChosenDaysStaff()
+        OnUi(Sub()
+                 Dim f = OpenWithOwnRows()
+                 Assert.Equal("水", f.cbo曜日0.Text)
+                 Assert.Equal({"木村和子さんは､伊藤ハルさんに対し、就業可能です。"}, Answer(Sub() f.btn就業チェック.PerformClick()))
+             End Sub)
+    End Sub
+
+    ' 佐藤一郎 works 木 but has no visit: no status sentence, and the screen goes on.
+    <Fact> Public Sub J24_AWorkingStaffMemberWithoutVisits()
+        OnUi(Sub()
+                 Dim f = OpenWithOwnRows()
+                 f.TabControl1.SelectedIndex = 1
+                 f.cbo曜日1.SelectedItem = "木"
+                 f.cbo介護スタッフ.SelectedItem = "佐藤一郎"
+                 Assert.Equal("", f.txtステータス.Text)
+                 Assert.Empty(Column(f.DataGridView1, 0))
+                 f.cbo介護スタッフ.SelectedItem = "木村和子"
+                 Assert.Equal({"渡辺正男"}, Column(f.DataGridView1, 0))
+             End Sub)
+    End Sub
+End Class
