@@ -1,5 +1,5 @@
 ' Stands in for what Windows Forms' Binding does and Mono's does not: showing a Boolean column in a CheckBox's
-' CheckState (登録's 出勤日 and 利用日 boxes are bound so).
+' CheckState, an empty one (a new record's) as Indeterminate (登録's 出勤日 and 利用日 boxes are bound so).
 Partial Public Class 登録
     Private Sub FormatCheckStates(ByVal sender As Object, ByVal e As EventArgs) Handles Me.HandleCreated
         FormatCheckStates(Me)
@@ -16,5 +16,6 @@ Partial Public Class 登録
 
     Private Sub BooleanToCheckState(ByVal sender As Object, ByVal e As ConvertEventArgs)
         If TypeOf e.Value Is Boolean Then e.Value = If(CBool(e.Value), CheckState.Checked, CheckState.Unchecked)
+        If e.Value Is DBNull.Value Then e.Value = CheckState.Indeterminate
     End Sub
 End Class

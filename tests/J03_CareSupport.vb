@@ -1,6 +1,6 @@
 ' J03: the care-support offices on tab サービス事業者.
 Public Class J03_CareSupport
-    <Fact> Public Sub GridAndBoxesShowTheOfficesNewNumberDuplicateAndBlinkPrompt()
+    <Fact> Public Sub GridAndBoxesShowTheOfficesDuplicateAndBlinkPrompt()
         OnUi(Sub()
                  Dim f = Start()
                  Dim g = f.介護支援事業者DataGridView
@@ -9,11 +9,6 @@ Public Class J03_CareSupport
                  Assert.Equal("さくら地域包括支援センター", g.Rows(3).Cells(2).Value)
                  Assert.Equal("こぶし居宅介護支援センター", f.txt介護支援事業所名.Text)
                  Assert.Equal("長谷川友子", f.txt介護支援事業所担当.Text)
-
-                 Answer(Sub() f.cmdUpdate.PerformClick())
-                 Assert.Equal("更新", f.cmdUpdate.Text)
-                 f.btnAddNew.PerformClick()
-                 Assert.Equal("5", f.txt介護支援事業者整理番号.Text)
 
                  Dim texts = Answer(Sub() Fire(f.txt介護支援事業所担当, "KeyDown", New KeyEventArgs(Keys.Enter)))
                  Assert.Equal({"点滅するボタンを点滅後クリックし、データを登録／更新してください"}, texts)
@@ -26,6 +21,30 @@ Public Class J03_CareSupport
                  texts = Answer(Sub() g.CurrentCell = g.Rows(2).Cells(0))
                  Assert.Equal({"重複エラー"}, texts)
                  Assert.Equal(1, g.CurrentCell.RowIndex)
+             End Sub)
+    End Sub
+
+    ' >* on each tab: the new blank record is the one shown, so the proposed number lands on it, not on the record shown before.
+    <Fact> Public Sub AddNewShowsABlankRecordOnEachTab()
+        OnUi(Sub()
+                 Dim f = Start()
+                 Dim g = f.介護支援事業者DataGridView
+                 Answer(Sub() f.cmdUpdate.PerformClick())
+                 Assert.Equal("更新", f.cmdUpdate.Text)
+                 f.btnAddNew.PerformClick()
+                 Assert.Equal("5", f.txt介護支援事業者整理番号.Text)
+                 f.txt介護支援事業者整理番号.Focus()
+                 f.txt介護支援事業所名.Focus()
+                 Assert.Equal({"1", "2", "3", "4", "5"}, g.Rows.Cast(Of DataGridViewRow).Take(5).Select(Function(r) CStr(r.Cells(0).FormattedValue)))
+                 Assert.Equal(4, g.CurrentRow.Index)
+
+                 f.TabControl1.SelectedIndex = 2
+                 f.btnAddNew.PerformClick()
+                 Assert.Equal({"7", ""}, {f.txt整理番号.Text, f.txt受給者氏名.Text})
+                 Answer(Sub() f.cmdUpdate.PerformClick())
+                 f.TabControl1.SelectedIndex = 1
+                 f.btnAddNew.PerformClick()
+                 Assert.Equal({"5", ""}, {f.txt実施者整理番号.Text, f.txt実施者氏名.Text})
              End Sub)
     End Sub
 End Class
