@@ -2,7 +2,8 @@
 ' - keeping its rows through a Fill of its table: Mono's CurrencyManager moves to row 0 before the grid has reloaded
 '   its rows, so the grid takes the move for the user entering its new row and adds an empty record;
 ' - RowValidating before an edit is committed: Mono's grid never raises it, and commits each cell to the record as
-'   it is left, so RowValidating is raised there, with the cell's new value, where Mono can still cancel.
+'   it is left, so RowValidating is raised there, with the cell's new value, where Mono can still cancel; a cancelled
+'   value is taken back out of the record, so the edit stays in the cell and Esc gives back the row's value.
 Partial Public Class 登録
     Protected Overrides Sub OnLoad(ByVal e As EventArgs)
         介護支援事業者DataGridView.DataSource = Nothing
@@ -11,9 +12,12 @@ Partial Public Class 登録
     End Sub
 
     Private Sub RaiseRowValidating(ByVal sender As Object, ByVal e As DataGridViewCellValidatingEventArgs) Handles 介護支援事業者DataGridView.CellValidating
-        介護支援事業者DataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Value = e.FormattedValue
+        Dim cell = 介護支援事業者DataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex)
+        Dim value = cell.Value
+        cell.Value = e.FormattedValue
         Dim row As New DataGridViewCellCancelEventArgs(e.ColumnIndex, e.RowIndex)
         介護支援事業者DataGridView_RowValidating(sender, row)
         e.Cancel = row.Cancel
+        If e.Cancel Then cell.Value = value
     End Sub
 End Class

@@ -1,6 +1,6 @@
 ' J03: the care-support offices on tab サービス事業者.
 Public Class J03_CareSupport
-    <Fact> Public Sub GridAndBoxesShowTheOfficesDuplicateAndBlinkPrompt()
+    <Fact> Public Sub GridAndBoxesShowTheOfficesAndBlinkPrompt()
         OnUi(Sub()
                  Dim f = Start()
                  Dim g = f.介護支援事業者DataGridView
@@ -14,13 +14,6 @@ Public Class J03_CareSupport
                  Assert.Equal({"点滅するボタンを点滅後クリックし、データを登録／更新してください"}, texts)
                  Assert.True(f.Timer2.Enabled)
                  Assert.Equal(10, f.Timer2.Tag)
-
-                 g.CurrentCell = g.Rows(1).Cells(0)
-                 g.BeginEdit(True)
-                 g.EditingControl.Text = "1"
-                 texts = Answer(Sub() g.CurrentCell = g.Rows(2).Cells(0))
-                 Assert.Equal({"重複エラー"}, texts)
-                 Assert.Equal(1, g.CurrentCell.RowIndex)
              End Sub)
     End Sub
 
@@ -45,6 +38,24 @@ Public Class J03_CareSupport
                  f.TabControl1.SelectedIndex = 1
                  f.btnAddNew.PerformClick()
                  Assert.Equal({"5", ""}, {f.txt実施者整理番号.Text, f.txt実施者氏名.Text})
+             End Sub)
+    End Sub
+
+    ' A duplicate 整理番号 typed in the grid: 「重複エラー」 keeps the edit in the cell, and Esc gives back the row's number.
+    <Fact> Public Sub EscAfterTheDuplicateErrorGivesBackTheRowsNumber()
+        OnUi(Sub()
+                 Dim f = Start()
+                 Dim g = f.介護支援事業者DataGridView
+                 g.CurrentCell = g.Rows(1).Cells(0)
+                 g.BeginEdit(True)
+                 g.EditingControl.Text = "1"
+                 Dim texts = Answer(Sub() g.CurrentCell = g.Rows(2).Cells(0))
+                 Assert.Equal({"重複エラー"}, texts)
+                 Assert.Equal(1, g.CurrentCell.RowIndex)
+                 Assert.Equal("1", g.EditingControl.Text)
+                 Fire(g, "KeyDown", New KeyEventArgs(Keys.Escape))
+                 Assert.Equal("2", CStr(g.Rows(1).Cells(0).Value))
+                 Assert.Equal("2", f.txt介護支援事業者整理番号.Text)
              End Sub)
     End Sub
 End Class
