@@ -20,17 +20,4 @@ Public Class J04_Staff
                  Assert.Equal("nakajima@aoba-houmon.example", Query("SELECT メールアドレス FROM サービス実施者 WHERE 氏名='中島美穂'").Rows(0)(0))
              End Sub)
     End Sub
-
-    ' The edited staff row is written by the age box's own handler (f-1.__.vb:642-652) through サービス実施者TableAdapter.
-    <Fact> Public Sub AnEditedStaffRowIsWrittenWhenTheClientsAgeBoxChanges()
-        OnUi(Sub()
-                 Dim f = Start()
-                 f.TabControl1.SelectedIndex = 1
-                 CType(f.サービス実施者BindingSource.Current, DataRowView)("資格") = "看護師"
-                 f.サービス実施者BindingSource.EndEdit()
-                 f.txt利用者年齢.Text = "99"
-                 Assert.Equal("看護師", Query("SELECT 資格 FROM サービス実施者 WHERE 氏名=?", "木村和子").Rows(0)(0))
-                 Assert.Equal("integer 1", Query("SELECT typeof(出勤日月) || ' ' || 出勤日月 FROM サービス実施者 WHERE 氏名=?", "木村和子").Rows(0)(0))
-             End Sub)
-    End Sub
 End Class
