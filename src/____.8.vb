@@ -73,15 +73,7 @@ Partial Public Class 担当割当
                     DataGridView1.Columns(5).Width = 100
                     '割当表の取得
                     '曜日：月の割当表　確認
-                    Dim adp2 As OleDbDataAdapter
-                    Dim dt2 As DataTable
-                    ' This counts every staff member's Monday assignments, not only the selected
-                    ' one's. When there are none, or dt5 holds no visit of the selected one, both
-                    ' status checks are skipped and the status box stays empty.
-                    adp2 = New OleDbDataAdapter("SELECT 割当表.介護スタッフ FROM 割当表 WHERE 介護スタッフ IS NOT NULL AND (割当表.利用日)='月'", cn)
-                    dt2 = New DataTable
-                    adp2.Fill(dt2)
-                    If dt2.Rows.Count = 0 Or dt5.Rows.Count = 0 Then
+                    If dt5.Rows.Count = 0 Then
                     Else
                         '選択したスタッフが一日の勤務を既に終えているか確認
                         Dim cmd2 As OleDbCommand
@@ -238,16 +230,7 @@ Partial Public Class 担当割当
                     DataGridView1.Columns(5).Width = 100
                     '割当表の取得
                     '曜日：火の割当表　確認
-                    Dim adp6 As OleDbDataAdapter
-                    Dim dt6 As DataTable
-                    ' This counts any staff member's Tuesday assignment. Zero rows skips the
-                    ' status checks.
-                    adp6 = New OleDbDataAdapter("SELECT 割当表.介護スタッフ FROM 割当表 WHERE 介護スタッフ IS NOT NULL And (割当表.利用日)='火'", cn)
-                    dt6 = New DataTable
-                    adp6.Fill(dt6)
-                    ' The status checks run only when at least one Tuesday assignment exists for
-                    ' anyone and dt5 holds one of the selected staff member's.
-                    If dt6.Rows.Count = 0 Or dt5.Rows.Count = 0 Then
+                    If dt5.Rows.Count = 0 Then
                     Else
                         '選択したスタッフが一日の勤務を既に終えているか確認
                         '終了時刻を過ぎていれば、介護担当は勤務を終えています・・・テキストボックスに表示
@@ -374,14 +357,7 @@ Partial Public Class 担当割当
                     DataGridView1.Columns(5).Width = 100
                     '割当表の取得
                     '曜日：水の割当表　確認
-                    Dim adp2 As OleDbDataAdapter
-                    Dim dt2 As DataTable
-                    ' This checks for any Wednesday assignment by any staff member before the
-                    ' status checks.
-                    adp2 = New OleDbDataAdapter("SELECT 割当表.介護スタッフ FROM 割当表 WHERE 介護スタッフ IS NOT NULL And (割当表.利用日)='水'", cn)
-                    dt2 = New DataTable
-                    adp2.Fill(dt2)
-                    If dt2.Rows.Count = 0 Or dt5.Rows.Count = 0 Then
+                    If dt5.Rows.Count = 0 Then
                     Else
                         '選択したスタッフが一日の勤務を既に終えているか確認
                         '終了時刻を過ぎていれば、介護担当は勤務を終えています・・・テキストボックスに表示
@@ -504,14 +480,7 @@ Partial Public Class 担当割当
                     DataGridView1.Columns(5).Width = 100
                     '割当表の取得
                     '曜日：木の割当表　確認
-                    Dim adp2 As OleDbDataAdapter
-                    Dim dt2 As DataTable
-                    ' Any staff member's Thursday assignment lets the status checks run, when dt5
-                    ' holds one of the selected staff member's.
-                    adp2 = New OleDbDataAdapter("SELECT 割当表.介護スタッフ FROM 割当表 WHERE 介護スタッフ IS NOT NULL And (割当表.利用日)='木'", cn)
-                    dt2 = New DataTable
-                    adp2.Fill(dt2)
-                    If dt2.Rows.Count = 0 Or dt5.Rows.Count = 0 Then
+                    If dt5.Rows.Count = 0 Then
                     Else
                         '選択したスタッフが一日の勤務を既に終えているか確認
                         '終了時刻を過ぎていれば、介護担当は勤務を終えています・・・テキストボックスに表示
@@ -632,14 +601,7 @@ Partial Public Class 担当割当
                     DataGridView1.Columns(5).Width = 100
                     '割当表の取得
                     '曜日：金の割当表　確認
-                    Dim adp2 As OleDbDataAdapter
-                    Dim dt2 As DataTable
-                    ' Any staff member's Friday assignment allows the status checks, when dt5 holds
-                    ' one of the selected staff member's.
-                    adp2 = New OleDbDataAdapter("SELECT 割当表.介護スタッフ FROM 割当表 WHERE 介護スタッフ IS NOT NULL And (割当表.利用日)='金'", cn)
-                    dt2 = New DataTable
-                    adp2.Fill(dt2)
-                    If dt2.Rows.Count = 0 Or dt5.Rows.Count = 0 Then
+                    If dt5.Rows.Count = 0 Then
                     Else
                         '選択したスタッフが一日の勤務を既に終えているか確認
                         '終了時刻を過ぎていれば、介護担当は勤務を終えています・・・テキストボックスに表示
@@ -758,14 +720,7 @@ Partial Public Class 担当割当
                     DataGridView1.Columns(5).Width = 100
                     '割当表の取得
                     '曜日：土の割当表　確認
-                    Dim adp2 As OleDbDataAdapter
-                    Dim dt2 As DataTable
-                    ' The status checks are gated on any Saturday assignment existing for anyone and
-                    ' on dt5 holding one of the selected staff member's.
-                    adp2 = New OleDbDataAdapter("SELECT 割当表.介護スタッフ FROM 割当表 WHERE 介護スタッフ IS NOT NULL And (割当表.利用日)='土'", cn)
-                    dt2 = New DataTable
-                    adp2.Fill(dt2)
-                    If dt2.Rows.Count = 0 Or dt5.Rows.Count = 0 Then
+                    If dt5.Rows.Count = 0 Then
                     Else
                         '選択したスタッフが一日の勤務を既に終えているか確認
                         '終了時刻を過ぎていれば、介護担当は勤務を終えています・・・テキストボックスに表示
@@ -882,14 +837,7 @@ Partial Public Class 担当割当
                     DataGridView1.Columns(5).Width = 100
                     '割当表の取得
                     '曜日：日の割当表　確認
-                    Dim adp2 As OleDbDataAdapter
-                    Dim dt2 As DataTable
-                    ' Any staff member's Sunday assignment lets the status checks run, when dt5
-                    ' holds one of the selected staff member's.
-                    adp2 = New OleDbDataAdapter("SELECT 割当表.介護スタッフ FROM 割当表 WHERE 介護スタッフ IS NOT NULL And (割当表.利用日)='日'", cn)
-                    dt2 = New DataTable
-                    adp2.Fill(dt2)
-                    If dt2.Rows.Count = 0 Or dt5.Rows.Count = 0 Then
+                    If dt5.Rows.Count = 0 Then
                     Else
                         '選択したスタッフが一日の勤務を既に終えているか確認
                         '終了時刻を過ぎていれば、介護担当は勤務を終えています・・・テキストボックスに表示
