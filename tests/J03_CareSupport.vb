@@ -58,4 +58,26 @@ Public Class J03_CareSupport
                  Assert.Equal("2", f.txt介護支援事業者整理番号.Text)
              End Sub)
     End Sub
+
+    ' After >* and a move to another row, the grid has one row per record, the added one with its proposed number,
+    ' and a number typed in the grid is checked against them all: a duplicate is refused, a unique one is taken.
+    <Fact> Public Sub AfterAddNewTheGridKeepsOneRowPerRecordAndChecksNumbers()
+        OnUi(Sub()
+                 Dim f = Start()
+                 Dim g = f.介護支援事業者DataGridView
+                 Answer(Sub() f.cmdUpdate.PerformClick())
+                 f.btnAddNew.PerformClick()
+                 g.CurrentCell = g.Rows(2).Cells(0)
+                 Assert.Equal({"1", "2", "3", "4", "5"}, g.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).FormattedValue)))
+
+                 g.BeginEdit(True)
+                 g.EditingControl.Text = "5"
+                 Assert.Equal({"重複エラー"}, Answer(Sub() g.CurrentCell = g.Rows(3).Cells(0)))
+                 Assert.Equal(2, g.CurrentCell.RowIndex)
+                 g.EditingControl.Text = "7"
+                 Assert.Empty(Answer(Sub() g.CurrentCell = g.Rows(3).Cells(0)))
+                 Assert.Equal({3, 6}, {g.CurrentCell.RowIndex, g.Rows.Count})
+                 Assert.Equal("7", CStr(g.Rows(2).Cells(0).Value))
+             End Sub)
+    End Sub
 End Class
