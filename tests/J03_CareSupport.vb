@@ -80,4 +80,25 @@ Public Class J03_CareSupport
                  Assert.Equal("7", CStr(g.Rows(2).Cells(0).Value))
              End Sub)
     End Sub
+
+    ' Offices typed into the grid's new row by keyboard: Down from the last office enters it, a number and Down take
+    ' it and move on to the next new row, and Up leaves that one untouched, so no blank record stays.
+    <Fact> Public Sub NumbersTypedIntoTheNewRowMakeOneRowEach()
+        OnUi(Sub()
+                 Dim f = Start()
+                 Dim g = f.介護支援事業者DataGridView
+                 g.CurrentCell = g.Rows(3).Cells(0)
+                 Fire(g, "KeyDown", New KeyEventArgs(Keys.Down))
+                 For Each number In {"6", "7"}
+                     g.BeginEdit(True)
+                     g.EditingControl.Text = number
+                     Fire(g, "KeyDown", New KeyEventArgs(Keys.Down))
+                 Next
+                 Assert.Equal({6, 8}, {g.CurrentCell.RowIndex, g.Rows.Count})
+                 Fire(g, "KeyDown", New KeyEventArgs(Keys.Up))
+                 Application.DoEvents()
+                 Assert.Equal({"1", "2", "3", "4", "6", "7", ""}, g.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).FormattedValue)))
+                 Assert.Equal(5, g.CurrentCell.RowIndex)
+             End Sub)
+    End Sub
 End Class
