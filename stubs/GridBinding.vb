@@ -44,8 +44,8 @@ Partial Public Class 登録
     End Sub
 
     Private Sub CommitAddedRecordOnLeave(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs) Handles 介護支援事業者DataGridView.RowLeave
-        Dim record = If(e.RowIndex < 介護支援事業者BindingSource.Count, CType(介護支援事業者BindingSource(e.RowIndex), DataRowView), Nothing)
-        If record Is Nothing Then Return
+        If e.RowIndex >= 介護支援事業者BindingSource.Count Then Return
+        Dim record As DataRowView = 介護支援事業者BindingSource(e.RowIndex)
         If record.IsNew Then
             介護支援事業者BindingSource.RaiseListChangedEvents = False
             介護支援事業者BindingSource.EndEdit()
