@@ -257,7 +257,7 @@ Public Class Calendar1
         dtBeginDate1 = currentYear.ToString("0000") + "." + currentMonth.ToString("00") + "." + currentDay.ToString("00")
 
         Dim Query15 As String
-        Dim con15 As New SqlClient.SqlConnection(My.Settings.わりあてーる体験版_H21FY_ConnectionString)
+        Using con15 As New SqlClient.SqlConnection(My.Settings.わりあてーる体験版_H21FY_ConnectionString)
         Dim da15 As SqlClient.SqlDataAdapter
         Dim dt15 As DataTable
         Dim da150 As SqlClient.SqlDataAdapter
@@ -287,6 +287,7 @@ Public Class Calendar1
         ' The slicing assumes CStr gives "yyyy/MM/dd" with no time part, e.g. 2014/09/30 becomes
         ' H26.09.30. The Heisei year is the Gregorian year minus 1988.
         dtBeginMonth = "H" & (Strings.Left(CStr(dt150.Rows(0).Item(0)), 4) - 1988) & "." & Mid(CStr(dt150.Rows(0).Item(0)), 6, 2) & "." & Strings.Right(CStr(dt150.Rows(0).Item(0)), 2)
+        End Using
 
         登録.txt認定有効期間開始.Text = drawDays
         登録.txt認定有効期間終了.Text = dtBeginMonth
