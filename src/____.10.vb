@@ -105,6 +105,7 @@ Partial Public Class 担当割当
             End If
         End If
 
+        cn5.Close()
     End Sub
 
     Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
@@ -122,9 +123,10 @@ Partial Public Class 担当割当
 
             Dim Max10 As Integer
             ' Count - 2 assumes the grid's last row is the empty new-entry row, so the last real
-            ' visit is one above it; with 5 rows, index 3 is read. The grid needs at least one
-            ' real row above that, or index -1 fails.
+            ' visit is one above it; with 5 rows, index 3 is read. With no real row above that,
+            ' the end-time check is skipped.
             Max10 = DataGridView1.Rows.Count - 2
+            If Max10 >= 0 Then
             Dim TimeNow10 As Date
             ' The time-only string converts to a Date on the default date, the same date
             ' TimeSerial gives, so the comparison below uses time of day only.
@@ -137,6 +139,7 @@ Partial Public Class 担当割当
             ' text is left unchanged.
             If TimeNow10 > TimeServiceEndTime50 Then
                 txtステータス.Text = cbo介護スタッフ.Text & "さんは、今日の介護を終了しました。"
+            End If
             End If
 
         Else
