@@ -89,9 +89,9 @@ Partial Module 帳票作成
                 .Cells(4, 9) = 担当割当.cbo曜日1.Text & "曜日"
 
                 ' Rows 7 to 18 take one visit each, matched by index to rows 19 onward, so 12
-                ' visits fit. A 13th writes its timeline into row 19, which the lower block also
-                ' uses, and its lower-block entry lands in row 31 beside the provider name.
-                For i As Integer = 0 To dt1.Rows.Count - 1
+                ' visits fit. Any visit after the 12th is left off the sheet, so none reaches row
+                ' 19 of the timeline or row 31 of the lower block.
+                For i As Integer = 0 To Math.Min(dt1.Rows.Count, 12) - 1
                     ' The client name is written twice: once beside the timeline row and once
                     ' beside the service content. Row 7+i and row 19+i always refer to the same
                     ' visit.
@@ -192,7 +192,7 @@ Partial Module 帳票作成
                 .Cells(4, 64) = "平成 " & Mid(担当割当.cbo実施年月1.Text, 2, 2) & "年 " & Right(担当割当.cbo実施年月1.Text, 2) & "月"
                 .Cells(4, 9) = 担当割当.cbo曜日1.Text & "曜日"
 
-                For i As Integer = 0 To dt1.Rows.Count - 1
+                For i As Integer = 0 To Math.Min(dt1.Rows.Count, 12) - 1
                     .Cells(7 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(19 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(7 + i, 55) = dt1.Rows(i)("住所").ToString
@@ -278,7 +278,7 @@ Partial Module 帳票作成
                 .Cells(4, 64) = "平成 " & Mid(担当割当.cbo実施年月1.Text, 2, 2) & "年 " & Right(担当割当.cbo実施年月1.Text, 2) & "月"
                 .Cells(4, 9) = 担当割当.cbo曜日1.Text & "曜日"
 
-                For i As Integer = 0 To dt1.Rows.Count - 1
+                For i As Integer = 0 To Math.Min(dt1.Rows.Count, 12) - 1
                     .Cells(7 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(19 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(7 + i, 55) = dt1.Rows(i)("住所").ToString
@@ -363,7 +363,7 @@ Partial Module 帳票作成
                 .Cells(4, 64) = "平成 " & Mid(担当割当.cbo実施年月1.Text, 2, 2) & "年 " & Right(担当割当.cbo実施年月1.Text, 2) & "月"
                 .Cells(4, 9) = 担当割当.cbo曜日1.Text & "曜日"
 
-                For i As Integer = 0 To dt1.Rows.Count - 1
+                For i As Integer = 0 To Math.Min(dt1.Rows.Count, 12) - 1
                     .Cells(7 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(19 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(7 + i, 55) = dt1.Rows(i)("住所").ToString
@@ -449,7 +449,7 @@ Partial Module 帳票作成
                 .Cells(4, 64) = "平成 " & Mid(担当割当.cbo実施年月1.Text, 2, 2) & "年 " & Right(担当割当.cbo実施年月1.Text, 2) & "月"
                 .Cells(4, 9) = 担当割当.cbo曜日1.Text & "曜日"
 
-                For i As Integer = 0 To dt1.Rows.Count - 1
+                For i As Integer = 0 To Math.Min(dt1.Rows.Count, 12) - 1
                     .Cells(7 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(19 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(7 + i, 55) = dt1.Rows(i)("住所").ToString
@@ -534,7 +534,7 @@ Partial Module 帳票作成
                 .Cells(4, 64) = "平成 " & Mid(担当割当.cbo実施年月1.Text, 2, 2) & "年 " & Right(担当割当.cbo実施年月1.Text, 2) & "月"
                 .Cells(4, 9) = 担当割当.cbo曜日1.Text & "曜日"
 
-                For i As Integer = 0 To dt1.Rows.Count - 1
+                For i As Integer = 0 To Math.Min(dt1.Rows.Count, 12) - 1
                     .Cells(7 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(19 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(7 + i, 55) = dt1.Rows(i)("住所").ToString
@@ -619,7 +619,7 @@ Partial Module 帳票作成
                 .Cells(4, 64) = "平成 " & Mid(担当割当.cbo実施年月1.Text, 2, 2) & "年 " & Right(担当割当.cbo実施年月1.Text, 2) & "月"
                 .Cells(4, 9) = 担当割当.cbo曜日1.Text & "曜日"
 
-                For i As Integer = 0 To dt1.Rows.Count - 1
+                For i As Integer = 0 To Math.Min(dt1.Rows.Count, 12) - 1
                     .Cells(7 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(19 + i, 1) = dt1.Rows(i)("利用者").ToString
                     .Cells(7 + i, 55) = dt1.Rows(i)("住所").ToString
@@ -697,10 +697,11 @@ Partial Module 帳票作成
             dt2 = New DataTable
             da2.Fill(dt2)
 
-            ' Row 31 is also where a 13th visit's lower-block entry would fall, in columns 1 and
-            ' 7.
+            ' Row 31 lies just below the lower block, which holds at most 12 visits in rows 19
+            ' to 30.
             .Cells(31, 2) = dt2.Rows(0)("居宅サービス事業者").ToString
         End With
+        con.Close()
 
         ' Suppressing alerts keeps SaveAs and Close from stopping on a prompt that the hidden
         ' Excel instance could never show.
