@@ -35,7 +35,8 @@ Partial Public Class 担当割当
         If MyConn.State = ConnectionState.Open Then MyConn.Close()
         MyConn.Open()
 
-        Dim MyCmd As OleDbCommand
+        Dim MyCmd As OleDbCommand = Nothing
+        Try
         'Dgrvから割当表へのアップデート
         Dim i As Integer
         For i = 0 To サービス受給者DataGridView.Rows.Count - 1
@@ -65,7 +66,12 @@ Partial Public Class 担当割当
             MyCmd.Parameters.AddWithValue("@元利用者", "" & サービス受給者DataGridView.Rows(i).Cells(0).Value)
             MyCmd.Parameters.AddWithValue("@元利用日", cbo曜日0.Text)
             MyCmd.ExecuteNonQuery()
+            MyCmd.Dispose()
         Next
+        Finally
+            If MyCmd IsNot Nothing Then MyCmd.Dispose()
+            MyConn.Close()
+        End Try
     End Sub
 
 #End Region
