@@ -8,7 +8,7 @@ Partial Public Class 担当割当
     ''' </summary>
     Private Sub btn就業チェック_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn就業チェック.Click
 
-        Dim t担当AccessConnection = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
+        Using t担当AccessConnection = New System.Data.OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
         ' Only the row count of this table is read below, as the row offset for the end time in
         ' the single-visit check.
         Dim t担当oledbad9 = New System.Data.OleDb.OleDbDataAdapter("SELECT 氏名 FROM サービス実施者 WHERE 出勤日" & cbo曜日0.Text & "=True ORDER BY 勤務時間開始 ; ", t担当AccessConnection)
@@ -315,5 +315,6 @@ Partial Public Class 担当割当
 
         End If
 
+        End Using
     End Sub
 End Class
