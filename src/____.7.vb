@@ -9,7 +9,7 @@ Partial Public Class 担当割当
     Private Sub cboサービス実施者_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboサービス実施者.SelectedIndexChanged
         ' The Jet 4.0 OLE DB provider exists only as a 32-bit component, so this only opens in a
         ' 32-bit process.
-        Dim cnA2 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
+        Using cnA2 As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
 
         ' Only the seven one-character weekday names match. Any other text, including empty, runs
         ' no query and leaves every field as it was.
@@ -106,6 +106,7 @@ Partial Public Class 担当割当
                 Me.cbo実施年月0.Text = dtクエリ日.Rows(0).Item("実施年月")
                 Me.cbo実施年月1.Text = dtクエリ日.Rows(0).Item("実施年月")
         End Select
+        End Using
     End Sub
 
 End Class
