@@ -456,6 +456,9 @@ Partial Module 帳票作成
 
         End With
 
+        cn.Close()
+        cn.Dispose()
+
         ' With alerts off, both SaveAs calls overwrite existing files of the same name without
         ' asking. Alerts are switched back on after the workbook is closed.
         xlApp.DisplayAlerts = False
