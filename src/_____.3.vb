@@ -71,6 +71,9 @@ Public Class 訪問先地図
         ' Drawn after the gray copy so black stays on top. The gray copy at (46,34) shows 4 pixels
         ' right of and below the black at (42,30) as a shadow.
         e.Graphics.DrawString(msg, fnt, cbrush, 42, 30)
+        cbrush.Dispose()
+        sbrush.Dispose()
+        fnt.Dispose()
 
     End Sub
 
