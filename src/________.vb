@@ -70,15 +70,17 @@ Partial Public Class 実施記録兼確認書
         da.SelectCommand.Parameters.AddWithValue("@介護スタッフ", 担当割当.cbo介護スタッフ.Text)
         da.SelectCommand.Parameters.AddWithValue("@実施年月", 担当割当.cbo実施年月0.Text)
         dtb = New DataTable
-        ' If no row matches, Rows(0) below throws. A DBNull in any shown column fails the
-        ' assignment to Text, since DBNull does not convert to String.
+        ' If no row matches, the four labels below keep their text. A DBNull in 氏名 or サービス内容
+        ' fails the assignment to Text, since DBNull does not convert to String.
         da.Fill(dtb)
 
         'テキストボックスに値を表示
-        lbl利用者.Text = dtb.Rows(0).Item("氏名")
-        lbl住所.Text = dtb.Rows(0).Item("住所")
-        lbl連絡先.Text = dtb.Rows(0).Item("連絡先")
-        lblサービス内容.Text = dtb.Rows(0).Item("サービス内容")
+        If dtb.Rows.Count > 0 Then
+            lbl利用者.Text = dtb.Rows(0).Item("氏名")
+            lbl住所.Text = dtb.Rows(0).Item("住所").ToString()
+            lbl連絡先.Text = dtb.Rows(0).Item("連絡先").ToString()
+            lblサービス内容.Text = dtb.Rows(0).Item("サービス内容")
+        End If
 
         ' The addressee is the 登録 form's office name with the suffix 殿.
         lbl宛先.Text = 登録.txt事業所名.Text & "殿"
@@ -138,6 +140,9 @@ Partial Public Class 実施記録兼確認書
         '表示２
         e.Graphics.DrawString(s, fnt, brushO, 294, 34)
         e.Graphics.DrawString(s, fnt, brush, 290, 30)
+        fnt.Dispose()
+        brush.Dispose()
+        brushO.Dispose()
 
 
     End Sub
@@ -187,8 +192,8 @@ Partial Public Class 実施記録兼確認書
             'テキストボックスに値を表示
 
             lbl利用者.Text = dtb.Rows(i).Item("氏名")
-            lbl住所.Text = dtb.Rows(i).Item("住所")
-            lbl連絡先.Text = dtb.Rows(i).Item("連絡先")
+            lbl住所.Text = dtb.Rows(i).Item("住所").ToString()
+            lbl連絡先.Text = dtb.Rows(i).Item("連絡先").ToString()
             lblサービス内容.Text = dtb.Rows(i).Item("サービス内容")
 
             計画.d()
@@ -198,7 +203,7 @@ Partial Public Class 実施記録兼確認書
     End Sub
 
     ''' <summary>
-    ''' Shows row 0 of a fresh query. If the table is empty, Rows(0) throws.
+    ''' Shows row 0 of a fresh query. If the table is empty, the labels keep their text.
     ''' </summary>
     Private Sub btnFirst_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFirst.Click
         Dim da As OleDb.OleDbDataAdapter
@@ -222,10 +227,12 @@ Partial Public Class 実施記録兼確認書
 
         'テキストボックスに値を表示
         i = 0
-        lbl利用者.Text = dtb.Rows(0).Item("氏名")
-        lbl住所.Text = dtb.Rows(0).Item("住所")
-        lbl連絡先.Text = dtb.Rows(0).Item("連絡先")
-        lblサービス内容.Text = dtb.Rows(0).Item("サービス内容")
+        If dtb.Rows.Count > 0 Then
+            lbl利用者.Text = dtb.Rows(0).Item("氏名")
+            lbl住所.Text = dtb.Rows(0).Item("住所").ToString()
+            lbl連絡先.Text = dtb.Rows(0).Item("連絡先").ToString()
+            lblサービス内容.Text = dtb.Rows(0).Item("サービス内容")
+        End If
 
         計画.d()
 
@@ -258,8 +265,8 @@ Partial Public Class 実施記録兼確認書
         i = i - 1
         If i <= dtb.Rows.Count - 1 And i >= 0 Then
             lbl利用者.Text = dtb.Rows(i).Item("氏名")
-            lbl住所.Text = dtb.Rows(i).Item("住所")
-            lbl連絡先.Text = dtb.Rows(i).Item("連絡先")
+            lbl住所.Text = dtb.Rows(i).Item("住所").ToString()
+            lbl連絡先.Text = dtb.Rows(i).Item("連絡先").ToString()
             lblサービス内容.Text = dtb.Rows(i).Item("サービス内容")
 
             計画.d()
@@ -267,7 +274,7 @@ Partial Public Class 実施記録兼確認書
     End Sub
 
     ''' <summary>
-    ''' Shows the row at Count - 1. An empty result makes this Rows(-1), which throws.
+    ''' Shows the row at Count - 1. If the result is empty, the labels keep their text.
     ''' </summary>
     Private Sub btnLast_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnLast.Click
         Dim da As OleDb.OleDbDataAdapter
@@ -291,10 +298,12 @@ Partial Public Class 実施記録兼確認書
 
         'テキストボックスに値を表示
         i = dtb.Rows.Count - 1
-        lbl利用者.Text = dtb.Rows(dtb.Rows.Count - 1).Item("氏名")
-        lbl住所.Text = dtb.Rows(dtb.Rows.Count - 1).Item("住所")
-        lbl連絡先.Text = dtb.Rows(dtb.Rows.Count - 1).Item("連絡先")
-        lblサービス内容.Text = dtb.Rows(dtb.Rows.Count - 1).Item("サービス内容")
+        If dtb.Rows.Count > 0 Then
+            lbl利用者.Text = dtb.Rows(dtb.Rows.Count - 1).Item("氏名")
+            lbl住所.Text = dtb.Rows(dtb.Rows.Count - 1).Item("住所").ToString()
+            lbl連絡先.Text = dtb.Rows(dtb.Rows.Count - 1).Item("連絡先").ToString()
+            lblサービス内容.Text = dtb.Rows(dtb.Rows.Count - 1).Item("サービス内容")
+        End If
 
         計画.d()
 
