@@ -12,7 +12,7 @@ Partial Public Class 登録
     ''' </summary>
     Private Sub 割当表()
         ''データベースとの接続
-        Dim Connection As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & "C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
+        Using Connection As New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & "C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
         ' データベースをオープンする
         Connection.Open()
 
@@ -509,6 +509,7 @@ Partial Public Class 登録
             End If
         End If
 
+        End Using
     End Sub
 
     Private Sub btn担当者割当_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn担当者割当.Click
