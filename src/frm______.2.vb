@@ -80,12 +80,12 @@ Partial Public Class 登録
                 End If
             End If
         End If
-        ' Taisho year is era year + 1911, so T1 is 1912. The layout matches the M block, but after
-        ' a one-digit era year a one-digit month is recognised by "/" at position 5, not ".".
+        ' Taisho year is era year + 1911, so T1 is 1912. The layout matches the M block, and after
+        ' a one-digit era year a one-digit month is recognised by "." or "/" at position 5.
         If Microsoft.VisualBasic.Strings.Left(txt生年月日スタッフ.Text, 1) = "T" Then
             'Ｔ自動思考変換ブロック [Tmm/dd.dd]　※例　########/01/01
             If Mid(txt生年月日スタッフ.Text, 3, 1) = "/" Then
-                If Mid(txt生年月日スタッフ.Text, 5, 1) = "/" Then
+                If Mid(txt生年月日スタッフ.Text, 5, 1) = "." OrElse Mid(txt生年月日スタッフ.Text, 5, 1) = "/" Then
                     diff = CDate(CStr(CDbl(Mid(txt生年月日スタッフ.Text, 2, 1)) + 1911) & "/" & "0" & Mid(txt生年月日スタッフ.Text, 4, 1) & "/" & Microsoft.VisualBasic.Strings.Right(txt生年月日スタッフ.Text, 2))
                     If Month(Now) < Val(Mid(txt生年月日スタッフ.Text, 4, 1)) Then
                         txtスタッフ年齢.Text = (DateDiff(DateInterval.Year, diff, Now) - 1)    'DateDiffで日付の差を年単位で求める。
