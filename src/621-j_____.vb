@@ -510,6 +510,7 @@ Partial Module 帳票作成
 
 
         End With
+        cnn.Close()
 
         ' With alerts off, SaveAs replaces a same-named file in Documents without asking. Alerts
         ' are turned back on before the instance quits.
