@@ -43,6 +43,9 @@ Public Class J09_BirthDate
                  Assert.Equal("M45.07.30", f.txt生年月日スタッフ.Text)
                  f.btnサービス実施者年齢変換.PerformClick()
                  Assert.Equal(Age(#7/30/1912#), f.txtスタッフ年齢.Text)
+                 f.txt生年月日スタッフ.Text = "T5/3.15"
+                 f.btnサービス実施者年齢変換.PerformClick()
+                 Assert.Equal(Age(#3/15/1916#), f.txtスタッフ年齢.Text)
 
                  f.TabControl1.SelectedIndex = 2
                  Answer(Sub() f.txt受給者生年月日.Focus(), Birthday("大正", "05", "11", 3))

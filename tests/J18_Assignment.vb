@@ -254,7 +254,7 @@ Public Class J18_J25_OwnStaffAndVisits
              End Sub)
     End Sub
 
-    ' 佐藤一郎 works 木 but has no visit: no status sentence, and the screen goes on.
+    ' 佐藤一郎 works 木 but has no visit: no status sentence, and the screen, the tab and his record screen go on.
     <Fact> Public Sub J24_AWorkingStaffMemberWithoutVisits()
         OnUi(Sub()
                  Dim f = OpenWithOwnRows()
@@ -263,6 +263,10 @@ Public Class J18_J25_OwnStaffAndVisits
                  f.cbo介護スタッフ.SelectedItem = "佐藤一郎"
                  Assert.Equal("", f.txtステータス.Text)
                  Assert.Empty(Column(f.DataGridView1, 0))
+                 f.TabControl1.SelectedIndex = 0
+                 f.TabControl1.SelectedIndex = 1
+                 MakeReport(f.Button10, "実施記録兼確認書(佐藤一郎_H27.04).xlsx")
+                 Assert.True(Forms.実施記録兼確認書.Visible)
                  f.cbo介護スタッフ.SelectedItem = "木村和子"
                  Assert.Equal({"渡辺正男"}, Column(f.DataGridView1, 0))
              End Sub)

@@ -78,6 +78,12 @@ Public Class J27_Plan
                      Assert.Equal("", ws.Cell("A9").GetString())
                      Assert.Equal("あおば訪問介護ステーション", ws.Cell("B31").GetString())
                  End Using
+                 ' 11 more 月 visits from 17:00 make 13: the sheet holds the first 12, and the lower block keeps its first name.
+                 Query("INSERT INTO 割当表 VALUES " & String.Join(", ", Enumerable.Range(0, 11).Select(Function(k) String.Format("(2, '渡辺正男', '生活援助３', '{0:00}:{1:00}:00', '{0:00}:{1:00}:00', '木村和子', '月', 'H27.04')", 17 + k \ 2, 30 * (k Mod 2)))))
+                 Using wb As New XLWorkbook(MakeReport(f.Button9, "実施計画表(木村和子_H27.04).xlsx"))
+                     Dim ws = wb.Worksheet(1)
+                     Assert.Equal({"渡辺正男", "田中キヨ", "", ""}, {ws.Cell("A18").GetString(), ws.Cell("A19").GetString(), ws.Cell("A31").GetString(), ws.Cell("G31").GetString()})
+                 End Using
              End Sub)
     End Sub
 End Class
@@ -113,13 +119,14 @@ End Class
 Public Class J29_RecordOnScreen
     <Fact> Public Sub ShowsPlannedDaysMarksActualsAndMovesBetweenClients()
         OnUi(Sub()
+                 Query("UPDATE サービス受給者 SET 連絡先=NULL WHERE 氏名='田中キヨ'")
                  Dim f = StaffTab("木村和子")
                  MakeReport(f.Button10, "実施記録兼確認書(木村和子_H27.04).xlsx")
                  Dim r = Forms.実施記録兼確認書
                  Dim shown = Function() r.lbl利用者.Text
                  Dim planned = Function() Enumerable.Range(1, 31).Where(Function(d) r.Controls("lbl計" & d).Text = "○").ToArray()
-                 Assert.Equal({"田中キヨ", "東京都文京区小石川5-9-12", "あおば訪問介護ステーション殿", "木村和子", "27", "04"},
-                              {shown(), r.lbl住所.Text, r.lbl宛先.Text, r.lbl介護スタッフ.Text, r.lbl年.Text, r.lbl月.Text})
+                 Assert.Equal({"田中キヨ", "東京都文京区小石川5-9-12", "", "あおば訪問介護ステーション殿", "木村和子", "27", "04"},
+                              {shown(), r.lbl住所.Text, r.lbl連絡先.Text, r.lbl宛先.Text, r.lbl介護スタッフ.Text, r.lbl年.Text, r.lbl月.Text})
                  Assert.Equal(PlannedDays("H27.04", "木村和子", "田中キヨ"), planned())
                  Fire(r.lbl実6, "Click", EventArgs.Empty)
                  Assert.Equal("●", r.lbl実6.Text)
