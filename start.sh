@@ -5,7 +5,7 @@ repo=$(cd "$(dirname "$0")" && pwd)
 exe="$repo/src/bin/Release/net48/わりあてーる体験版.exe"
 run="$repo/run"
 
-dotnet build "$repo/src/part.vbproj" -c Release -v q -nologo
+dotnet build "$repo/src/わりあてーる体験版.vbproj" -c Release -v q -nologo
 "$repo/src/データ/prepare.sh" "$run"
 
 # The mail server stand-in, unless something already listens on port 25.
