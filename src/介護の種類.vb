@@ -2,7 +2,7 @@ Module 介護の種類
     ''' <summary>
     ''' Loads the service-code rows for the care type chosen on 登録 and binds them to its grid.
     ''' </summary>
-    Public Sub a()
+    Public Sub サービスコード表示()
         ' データベース参照
         Const DBPath As String = "C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb"
         ' The database file must exist at this fixed path, or Fill throws. The Jet 4.0 provider

@@ -159,7 +159,7 @@ Partial Public Class 実施記録兼確認書
         lbl29.Visible = 日数 >= 29
         lbl30.Visible = 日数 >= 30
         lbl31.Visible = 日数 >= 31
-        計画.d()
+        計画.予定日表示()
     End Sub
 
     ''' <summary>
@@ -196,7 +196,7 @@ Partial Public Class 実施記録兼確認書
             lbl連絡先.Text = dtb.Rows(i).Item("連絡先").ToString()
             lblサービス内容.Text = dtb.Rows(i).Item("サービス内容")
 
-            計画.d()
+            計画.予定日表示()
 
         End If
 
@@ -234,7 +234,7 @@ Partial Public Class 実施記録兼確認書
             lblサービス内容.Text = dtb.Rows(0).Item("サービス内容")
         End If
 
-        計画.d()
+        計画.予定日表示()
 
     End Sub
 
@@ -269,7 +269,7 @@ Partial Public Class 実施記録兼確認書
             lbl連絡先.Text = dtb.Rows(i).Item("連絡先").ToString()
             lblサービス内容.Text = dtb.Rows(i).Item("サービス内容")
 
-            計画.d()
+            計画.予定日表示()
         End If
     End Sub
 
@@ -305,7 +305,7 @@ Partial Public Class 実施記録兼確認書
             lblサービス内容.Text = dtb.Rows(dtb.Rows.Count - 1).Item("サービス内容")
         End If
 
-        計画.d()
+        計画.予定日表示()
 
     End Sub
 

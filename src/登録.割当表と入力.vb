@@ -513,9 +513,9 @@ Partial Public Class 登録
     End Sub
 
     Private Sub btn担当者割当_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn担当者割当.Click
-        ' Moves to tab index 1 before calling 確認.c.
+        ' Moves to tab index 1 before calling 確認.必須項目確認.
         TabControl1.SelectedIndex = 1
-        確認.c()
+        確認.必須項目確認()
     End Sub
 
     Private Sub txt勤務時間帯開始_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles txt勤務時間帯開始.Enter

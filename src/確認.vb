@@ -6,7 +6,7 @@ Module 確認
     ''' walk, so moving a block changes which field the user is sent to first. Fields are only read
     ''' here; nothing is saved.
     ''' </summary>
-    Public Sub c()
+    Public Sub 必須項目確認()
         Dim e As Integer
         If 登録.txt事業所番号.Text = "" Then
             ' Each run reports just one missing field, so the message asks the user to look for

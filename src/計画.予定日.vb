@@ -6,7 +6,7 @@ Partial Module 計画
     ''' plus 29+k only when the month is that long. If lblWeekDay0 holds none of the seven weekday
     ''' characters, no branch runs and every label stays blank.
     ''' </summary>
-    Public Sub d()
+    Public Sub 予定日表示()
 
         実施記録兼確認書.lbl計1.Text = ""
         実施記録兼確認書.lbl計2.Text = ""

@@ -152,7 +152,7 @@ Public Class J29_RecordOnScreen
              End Sub)
     End Sub
 
-    ' 計画.d's ○ against the calendar, for every client of two staff members, in a 28-, 30- and 31-day month
+    ' 計画.予定日表示's ○ against the calendar, for every client of two staff members, in a 28-, 30- and 31-day month
     ' (cbo実施年月1; the data stay H27.04's through cbo実施年月0), each starting on another weekday.
     <Fact> Public Sub PlannedMarksFollowTheWeekdaysOf28_30And31DayMonths()
         OnUi(Sub()
