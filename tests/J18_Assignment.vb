@@ -222,7 +222,7 @@ Public Class J25_RouteMapUrl
     End Sub
 End Class
 
-' Issue 9 on rows of the test's own: 佐藤一郎 works 水 and 木 from 7:30 and has no visit; on 水 伊藤ハル (8:30–9:10)
+' Rows of the test's own: 佐藤一郎 works 水 and 木 from 7:30 and has no visit; on 水 伊藤ハル (8:30–9:10)
 ' and 山口清 (15:30–16:30) get visits with no staff yet, and 加藤茂's visit moves to 9:20–10:20 (Query runs the SQL
 ' on the run folder's database before the screen opens).
 Public Class J18_J25_OwnStaffAndVisits
