@@ -372,6 +372,9 @@ Partial Public Class 担当割当
             ' black text.
             e.Graphics.DrawString(msg, myfont, sb, 22, 31)
             e.Graphics.DrawString(msg, myfont, mybrush, 18, 27)
+            mybrush.Dispose()
+            sb.Dispose()
+            myfont.Dispose()
         End If
 
         If TabControl1.SelectedIndex = 1 Then
@@ -383,6 +386,9 @@ Partial Public Class 担当割当
             mybrush = New SolidBrush(Color.Black)
             e.Graphics.DrawString(msg, myfont, sb, 22, 31)
             e.Graphics.DrawString(msg, myfont, mybrush, 18, 27)
+            mybrush.Dispose()
+            sb.Dispose()
+            myfont.Dispose()
 
         End If
     End Sub

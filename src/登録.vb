@@ -115,6 +115,9 @@ Partial Public Class 登録
 
         e.Graphics.DrawString(myString1, myFont, mySolidBrush, 46, 34)
         e.Graphics.DrawString(myString1, myFont, mySolidBrush2, 42, 30)
+        mySolidBrush2.Dispose()
+        mySolidBrush.Dispose()
+        myFont.Dispose()
 
     End Sub
 
