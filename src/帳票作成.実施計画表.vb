@@ -6,8 +6,8 @@ Partial Module 帳票作成
     ''' <summary>
     ''' Builds one weekday's plan for the staff member and month chosen on the 担当割当 form. It reads
     ''' cbo介護スタッフ, cbo実施年月1 and cbo曜日1, fills the first sheet of the fixed template, and saves an
-    ''' .xlsx to My Documents. It returns nothing, and any failure is skipped over rather than
-    ''' reported.
+    ''' .xlsx to My Documents. It returns nothing. Any failure is skipped over, and only a failed
+    ''' save is reported.
     ''' </summary>
     Public Sub 実施計画表()
         ' From here on, every failing statement is skipped and execution carries on with the next
@@ -709,7 +709,9 @@ Partial Module 帳票作成
         ' The only workbook open in this hidden instance is the one opened from the template, so
         ' ActiveWorkbook refers to it. The path must match the one checked and deleted at the
         ' start.
+        Err.Clear()
         objAppExcel.ActiveWorkbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\実施計画表(" & 担当割当.cbo介護スタッフ.Text & "_" & 担当割当.cbo実施年月1.Text & ").xlsx")
+        If Err.Number <> 0 Then MsgBox("保存が失敗しました" & vbCrLf & vbCrLf & Err.Description)
         objAppExcel.ActiveWorkbook.Close(True)
         ' Alerts are restored before Quit. Quit then runs with no workbook open in this instance.
         objAppExcel.DisplayAlerts = True

@@ -14,7 +14,7 @@ Partial Module 帳票作成
     Sub 週間シフト作成1()
         ' Every failing statement below is passed over and the next one runs. A missing template,
         ' a null time or a staff member with no rows leaves cells unset, and the method still
-        ' reaches the save and the cleanup.
+        ' reaches the save and the cleanup. Only a failed save is reported.
         On Error Resume Next
 
         If IO.File.Exists(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\週間シフト表(" & 担当割当.cbo実施年月1.Text & ").xlsx") Then
@@ -72,13 +72,14 @@ Partial Module 帳票作成
 
             ' The Excel instance was started here and holds only this workbook, so Worksheets(1)
             ' is the same sheet as xlSheet. The day label spans columns 1 and 2 of the block, and
-            ' the bottom border separates it from the next day. With no staff on a day the end row
-            ' is one above the start row, so the range covers the last row of the previous block
-            ' and the row after it.
+            ' the bottom border separates it from the next day. A day with no staff has no rows, so
+            ' it gets no label.
+            If サービス実施者数月 > 0 Then
             xlApp.Worksheets(1).Range(.Cells(5, 1), .Cells(5 + サービス実施者数月 - 1, 2)).Merge()
             ' On a merged range the value is held by the top-left cell.
             xlApp.Worksheets(1).Range(.Cells(5, 1), .Cells(5 + サービス実施者数月 - 1, 2)).FormulaR1C1 = "月"
             xlApp.Worksheets(1).Range(.Cells(5, 1), .Cells(5 + サービス実施者数月 - 1, 2)).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
+            End If
 
             Dim da火 As OleDbDataAdapter = New OleDbDataAdapter("SELECT * FROM サービス実施者 WHERE 出勤日火=True", cnn)
             Dim dt火 As DataTable = New DataTable
@@ -95,9 +96,11 @@ Partial Module 帳票作成
                 .Cells(5 + サービス実施者数月 + N, 57) = CDate(dt火.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt火.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
+            If サービス実施者数火 > 0 Then
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 - 1, 2)).Merge()
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 - 1, 2)).FormulaR1C1 = "火"
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 - 1, 2)).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
+            End If
 
             Dim da水 As OleDbDataAdapter = New OleDbDataAdapter("SELECT * FROM サービス実施者 WHERE 出勤日水=True", cnn)
             Dim dt水 As DataTable = New DataTable
@@ -114,9 +117,11 @@ Partial Module 帳票作成
                 .Cells(5 + サービス実施者数月 + サービス実施者数火 + N, 57) = CDate(dt水.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt水.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
+            If サービス実施者数水 > 0 Then
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 - 1, 2)).Merge()
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 - 1, 2)).FormulaR1C1 = "水"
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 - 1, 2)).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
+            End If
 
             Dim da木 As OleDbDataAdapter = New OleDbDataAdapter("SELECT 割当表.* FROM 割当表 WHERE 実施年月=? And 利用日='木'", cnn)
             ' This result is filled for the month and weekday. The staff rows, hours and labels
@@ -139,9 +144,11 @@ Partial Module 帳票作成
                 .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + N, 57) = CDate(dt木曜出勤.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt木曜出勤.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
+            If サービス実施者数木 > 0 Then
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 - 1, 2)).Merge()
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 - 1, 2)).FormulaR1C1 = "木"
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 - 1, 2)).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
+            End If
 
             Dim da金 As OleDbDataAdapter = New OleDbDataAdapter("SELECT 割当表.* FROM 割当表 WHERE 実施年月=? And 利用日='金'", cnn)
             da金.SelectCommand.Parameters.AddWithValue("@実施年月", 担当割当.cbo実施年月1.Text)
@@ -162,9 +169,11 @@ Partial Module 帳票作成
                 .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + N, 57) = CDate(dt金曜出勤.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt金曜出勤.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
+            If サービス実施者数金 > 0 Then
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 - 1, 2)).Merge()
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 - 1, 2)).FormulaR1C1 = "金"
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 - 1, 2)).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
+            End If
 
             Dim da土 As OleDbDataAdapter = New OleDbDataAdapter("SELECT 割当表.* FROM 割当表 WHERE 実施年月=? And 利用日='土'", cnn)
             da土.SelectCommand.Parameters.AddWithValue("@実施年月", 担当割当.cbo実施年月1.Text)
@@ -185,9 +194,11 @@ Partial Module 帳票作成
                 .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + N, 57) = CDate(dt土曜出勤.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt土曜出勤.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
+            If サービス実施者数土 > 0 Then
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 - 1, 2)).Merge()
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 - 1, 2)).FormulaR1C1 = "土"
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 - 1, 2)).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
+            End If
 
             Dim da日 As OleDbDataAdapter = New OleDbDataAdapter("SELECT 割当表.* FROM 割当表 WHERE 実施年月=? And 利用日='日'", cnn)
             da日.SelectCommand.Parameters.AddWithValue("@実施年月", 担当割当.cbo実施年月1.Text)
@@ -209,9 +220,11 @@ Partial Module 帳票作成
                 .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 + N, 57) = CDate(dt日曜出勤.Rows(N)("勤務時間開始")).ToShortTimeString & " ～ " & CDate(dt日曜出勤.Rows(N)("勤務時間終了")).ToShortTimeString
             Next
 
+            If サービス実施者数日 > 0 Then
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 + サービス実施者数日 - 1, 2)).Merge()
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 + サービス実施者数日 - 1, 2)).FormulaR1C1 = "日"
             xlApp.Worksheets(1).Range(.Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 + サービス実施者数日 - 1, 2)).Borders(Excel.XlBordersIndex.xlEdgeBottom).LineStyle = Excel.XlLineStyle.xlContinuous
+            End If
 
             ' This centres the merged day labels in columns 1 and 2 across all blocks at once.
             xlApp.Worksheets(1).Range(.Cells(5, 1), .Cells(5 + サービス実施者数月 + サービス実施者数火 + サービス実施者数水 + サービス実施者数木 + サービス実施者数金 + サービス実施者数土 + サービス実施者数日 - 1, 2)).HorizontalAlignment = Excel.XlHAlign.xlHAlignCenter  '範囲全体の文字を中央揃えに指定
@@ -239,7 +252,7 @@ Partial Module 帳票作成
             .Cells(4, 69) = サービス実施者数木
             .Cells(4, 70) = サービス実施者数金
             .Cells(4, 71) = サービス実施者数土
-            .Cells(4, 67) = サービス実施者数日
+            .Cells(4, 72) = サービス実施者数日
 
             ' CObj makes the call late bound, so Max runs as Excel's MAX over the two cells. When
             ' the larger value is 5 or less, rows get height 21 and the names in column 3 get size
@@ -516,7 +529,9 @@ Partial Module 帳票作成
         ' are turned back on before the instance quits.
         xlApp.DisplayAlerts = False
         ' The file name uses the combo text as padded above.
+        Err.Clear()
         xlApp.ActiveWorkbook.SaveAs(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\週間シフト表(" & 担当割当.cbo実施年月1.Text & ").xlsx")
+        If Err.Number <> 0 Then MsgBox("保存が失敗しました" & vbCrLf & vbCrLf & Err.Description)
         xlApp.ActiveWorkbook.Close(True)
         xlApp.DisplayAlerts = True
         ' Release runs from sheet to sheets to book to books, with the application last after

@@ -8,7 +8,7 @@ Partial Module 帳票作成
 
         ' Every failing statement is skipped and execution continues with the next one. A missing
         ' template, a failed query or a bad cell reference therefore leaves the sheet partly
-        ' filled, and no message is shown.
+        ' filled. Only a failed save is reported.
         On Error Resume Next
 
         Dim cn As OleDb.OleDbConnection
@@ -452,7 +452,7 @@ Partial Module 帳票作成
             .Cells(4, 69) = ""
             .Cells(4, 70) = ""
             .Cells(4, 71) = ""
-            .Cells(4, 67) = ""
+            .Cells(4, 72) = ""
 
         End With
 
@@ -465,11 +465,13 @@ Partial Module 帳票作成
 
         ' The template is the only workbook opened in this Excel instance, so ActiveWorkbook here
         ' is xlBook.
+        Err.Clear()
         xlApp.ActiveWorkbook.SaveAs(System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & "週間シフト表(" & 担当割当.cbo実施年月1.Text & ").xlsx")
         HTMLpath = System.Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments) & "\" & "週間シフト表(" & 担当割当.cbo実施年月1.Text & ").htm"
         ' After saving the sheet as HTML, Excel treats the workbook as the .htm file, so the .xlsx
         ' save must come before this one.
         xlSheet.SaveAs(HTMLpath, Microsoft.Office.Interop.Excel.XlFileFormat.xlHtml)
+        If Err.Number <> 0 Then MsgBox("保存が失敗しました" & vbCrLf & vbCrLf & Err.Description)
         xlApp.ActiveWorkbook.Close(True)
         xlApp.DisplayAlerts = True
 

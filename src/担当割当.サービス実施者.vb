@@ -24,7 +24,8 @@ Partial Public Class 担当割当
                 adapterクエリ月.SelectCommand.Parameters.AddWithValue("?", Me.cboサービス実施者.Text)
                 Dim dtクエリ月 As New DataTable()
                 adapterクエリ月.Fill(dtクエリ月)
-                ' If no row matches, Rows(0) throws here, before any field is changed.
+                If dtクエリ月.Rows.Count > 0 Then
+                ' If no row matches, every field is left as it was.
                 Me.txt開始.Text = dtクエリ月.Rows(0).Item("勤務時間開始")
                 Me.txt終了.Text = dtクエリ月.Rows(0).Item("勤務時間終了")
                 ' The 介護 time fields start out equal to the shift times read above.
@@ -33,78 +34,91 @@ Partial Public Class 担当割当
                 ' Both month combos receive the same 実施年月 value.
                 Me.cbo実施年月0.Text = dtクエリ月.Rows(0).Item("実施年月")
                 Me.cbo実施年月1.Text = dtクエリ月.Rows(0).Item("実施年月")
+                End If
             Case "火"
                 cnA2.Open()
                 Dim adapterクエリ火 As New OleDb.OleDbDataAdapter("SELECT サービス実施者.*" & "  From サービス実施者 WHERE 氏名=?" & " And " & "サービス実施者.出勤日火=True" & " ORDER BY 勤務時間開始 ASC;", cnA2)
                 adapterクエリ火.SelectCommand.Parameters.AddWithValue("?", Me.cboサービス実施者.Text)
                 Dim dtクエリ火 As New DataTable()
                 adapterクエリ火.Fill(dtクエリ火)
+                If dtクエリ火.Rows.Count > 0 Then
                 Me.txt開始.Text = dtクエリ火.Rows(0).Item("勤務時間開始")
                 Me.txt終了.Text = dtクエリ火.Rows(0).Item("勤務時間終了")
                 Me.txt介護開始.Text = dtクエリ火.Rows(0).Item("勤務時間開始")
                 Me.txt介護終了.Text = dtクエリ火.Rows(0).Item("勤務時間終了")
                 Me.cbo実施年月0.Text = dtクエリ火.Rows(0).Item("実施年月")
                 Me.cbo実施年月1.Text = dtクエリ火.Rows(0).Item("実施年月")
+                End If
             Case "水"
                 cnA2.Open()
                 Dim adapterクエリ水 As New OleDb.OleDbDataAdapter("SELECT サービス実施者.*" & "  From サービス実施者 WHERE 氏名=?" & " And " & "サービス実施者.出勤日水=True" & " ORDER BY 勤務時間開始 ASC;", cnA2)
                 adapterクエリ水.SelectCommand.Parameters.AddWithValue("?", Me.cboサービス実施者.Text)
                 Dim dtクエリ水 As New DataTable()
                 adapterクエリ水.Fill(dtクエリ水)
+                If dtクエリ水.Rows.Count > 0 Then
                 Me.txt開始.Text = dtクエリ水.Rows(0).Item("勤務時間開始")
                 Me.txt終了.Text = dtクエリ水.Rows(0).Item("勤務時間終了")
                 Me.txt介護開始.Text = dtクエリ水.Rows(0).Item("勤務時間開始")
                 Me.txt介護終了.Text = dtクエリ水.Rows(0).Item("勤務時間終了")
                 Me.cbo実施年月0.Text = dtクエリ水.Rows(0).Item("実施年月")
                 Me.cbo実施年月1.Text = dtクエリ水.Rows(0).Item("実施年月")
+                End If
             Case "木"
                 cnA2.Open()
                 Dim adapterクエリ木 As New OleDb.OleDbDataAdapter("SELECT サービス実施者.*" & "  From サービス実施者 WHERE 氏名=?" & " And " & "サービス実施者.出勤日木=True" & " ORDER BY 勤務時間開始 ASC;", cnA2)
                 adapterクエリ木.SelectCommand.Parameters.AddWithValue("?", Me.cboサービス実施者.Text)
                 Dim dtクエリ木 As New DataTable()
                 adapterクエリ木.Fill(dtクエリ木)
+                If dtクエリ木.Rows.Count > 0 Then
                 Me.txt開始.Text = dtクエリ木.Rows(0).Item("勤務時間開始")
                 Me.txt終了.Text = dtクエリ木.Rows(0).Item("勤務時間終了")
                 Me.txt介護開始.Text = dtクエリ木.Rows(0).Item("勤務時間開始")
                 Me.txt介護終了.Text = dtクエリ木.Rows(0).Item("勤務時間終了")
                 Me.cbo実施年月0.Text = dtクエリ木.Rows(0).Item("実施年月")
                 Me.cbo実施年月1.Text = dtクエリ木.Rows(0).Item("実施年月")
+                End If
             Case "金"
                 cnA2.Open()
                 Dim adapterクエリ金 As New OleDb.OleDbDataAdapter("SELECT サービス実施者.*" & "  From サービス実施者 WHERE 氏名=?" & " And " & "サービス実施者.出勤日金=True" & " ORDER BY 勤務時間開始 ASC;", cnA2)
                 adapterクエリ金.SelectCommand.Parameters.AddWithValue("?", Me.cboサービス実施者.Text)
                 Dim dtクエリ金 As New DataTable()
                 adapterクエリ金.Fill(dtクエリ金)
+                If dtクエリ金.Rows.Count > 0 Then
                 Me.txt開始.Text = dtクエリ金.Rows(0).Item("勤務時間開始")
                 Me.txt終了.Text = dtクエリ金.Rows(0).Item("勤務時間終了")
                 Me.txt介護開始.Text = dtクエリ金.Rows(0).Item("勤務時間開始")
                 Me.txt介護終了.Text = dtクエリ金.Rows(0).Item("勤務時間終了")
                 Me.cbo実施年月0.Text = dtクエリ金.Rows(0).Item("実施年月")
                 Me.cbo実施年月1.Text = dtクエリ金.Rows(0).Item("実施年月")
+                End If
             Case "土"
                 cnA2.Open()
                 Dim adapterクエリ土 As New OleDb.OleDbDataAdapter("SELECT サービス実施者.*" & "  From サービス実施者 WHERE 氏名=?" & " And " & "サービス実施者.出勤日土=True" & " ORDER BY 勤務時間開始 ASC;", cnA2)
                 adapterクエリ土.SelectCommand.Parameters.AddWithValue("?", Me.cboサービス実施者.Text)
                 Dim dtクエリ土 As New DataTable()
                 adapterクエリ土.Fill(dtクエリ土)
+                If dtクエリ土.Rows.Count > 0 Then
                 Me.txt開始.Text = dtクエリ土.Rows(0).Item("勤務時間開始")
                 Me.txt終了.Text = dtクエリ土.Rows(0).Item("勤務時間終了")
                 Me.txt介護開始.Text = dtクエリ土.Rows(0).Item("勤務時間開始")
                 Me.txt介護終了.Text = dtクエリ土.Rows(0).Item("勤務時間終了")
                 Me.cbo実施年月0.Text = dtクエリ土.Rows(0).Item("実施年月")
                 Me.cbo実施年月1.Text = dtクエリ土.Rows(0).Item("実施年月")
+                End If
             Case "日"
                 cnA2.Open()
                 Dim adapterクエリ日 As New OleDb.OleDbDataAdapter("SELECT サービス実施者.*" & "  From サービス実施者 WHERE 氏名=?" & " And " & "サービス実施者.出勤日日=True" & " ORDER BY 勤務時間開始 ASC;", cnA2)
                 adapterクエリ日.SelectCommand.Parameters.AddWithValue("?", Me.cboサービス実施者.Text)
                 Dim dtクエリ日 As New DataTable()
                 adapterクエリ日.Fill(dtクエリ日)
+                If dtクエリ日.Rows.Count > 0 Then
                 Me.txt開始.Text = dtクエリ日.Rows(0).Item("勤務時間開始")
                 Me.txt終了.Text = dtクエリ日.Rows(0).Item("勤務時間終了")
                 Me.txt介護開始.Text = dtクエリ日.Rows(0).Item("勤務時間開始")
                 Me.txt介護終了.Text = dtクエリ日.Rows(0).Item("勤務時間終了")
                 Me.cbo実施年月0.Text = dtクエリ日.Rows(0).Item("実施年月")
                 Me.cbo実施年月1.Text = dtクエリ日.Rows(0).Item("実施年月")
+                End If
         End Select
         End Using
     End Sub

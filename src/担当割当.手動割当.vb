@@ -40,8 +40,8 @@ Partial Public Class 担当割当
         'Dgrvから割当表へのアップデート
         Dim i As Integer
         For i = 0 To サービス受給者DataGridView.Rows.Count - 1
-            ' Rows are matched on 利用者 and weekday only. 実施年月 is written but is not part of the
-            ' match.
+            ' Rows are matched on 利用者, weekday and start, so each of a client's visits that day
+            ' keeps its own row. 実施年月 is written but is not part of the match.
             MyCmd = New OleDbCommand("UPDATE 割当表  " & _
                                       "SET 利用者=?, " & _
                                   "サービス内容=?, " & _
@@ -51,9 +51,10 @@ Partial Public Class 担当割当
                                       "利用日=?, " & _
                                   "実施年月=? " & _
                              "WHERE 利用者=? And " & _
-                                      "利用日=?", MyConn)
-            ' OleDb fills the ? placeholders by position, not by name. These nine must stay in SQL
-            ' order; the last two fill the WHERE clause.
+                                      "利用日=? And " & _
+                                      "開始=?", MyConn)
+            ' OleDb fills the ? placeholders by position, not by name. These ten must stay in SQL
+            ' order; the last three fill the WHERE clause.
             MyCmd.Parameters.AddWithValue("@利用者", "" & サービス受給者DataGridView.Rows(i).Cells(0).Value)
             MyCmd.Parameters.AddWithValue("@サービス内容", "" & サービス受給者DataGridView.Rows(i).Cells(1).Value)
             MyCmd.Parameters.AddWithValue("@開始", "" & サービス受給者DataGridView.Rows(i).Cells(2).Value)
@@ -65,6 +66,7 @@ Partial Public Class 担当割当
             MyCmd.Parameters.AddWithValue("@実施年月", cbo実施年月0.Text)
             MyCmd.Parameters.AddWithValue("@元利用者", "" & サービス受給者DataGridView.Rows(i).Cells(0).Value)
             MyCmd.Parameters.AddWithValue("@元利用日", cbo曜日0.Text)
+            MyCmd.Parameters.AddWithValue("@元開始", サービス受給者DataGridView.Rows(i).Cells(2).Value)
             MyCmd.ExecuteNonQuery()
             MyCmd.Dispose()
         Next

@@ -74,17 +74,18 @@ Partial Public Class 担当割当
                 ' date. Any date part stored in the database does not affect the comparison.
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
                 ' The test is strictly later, so a visit starting exactly at end plus travel
-                ' (11:20 in the example) is not handed over. When the test fails, column 4 keeps
-                ' the staff value loaded from the database.
+                ' (11:20 in the example) is not handed over. When the test fails, column 4 is
+                ' emptied, so the visit is left without staff.
                 If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
+                Else
+                    サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = ""
                 End If
             Next
 
             For num As Integer = 0 To サービス受給者DataGridView.Rows.Count - 1
-                ' Every grid row is written back. The WHERE matches on client and weekday only, so
-                ' if a client has several visits that day, each of those database rows receives
-                ' the values of whichever grid row for that client runs last. 利用日 is set to the
+                ' Every grid row is written back. The WHERE matches on client, weekday and start,
+                ' so each of a client's visits that day keeps its own row. 利用日 is set to the
                 ' same literal it is matched on.
                 AutoCom = New OleDb.OleDbCommand( _
                     "UPDATE 割当表 " & _
@@ -95,10 +96,10 @@ Partial Public Class 担当割当
                     "介護スタッフ=?, " & _
                     "利用日='月', " & _
                     "実施年月=? " & _
-                    "WHERE 利用者=? And 利用日='月'", AutoCon)
-                ' OleDb parameters are positional, so these seven AddWithValue calls must stay in
-                ' the order of the ? marks, with the last one being the WHERE client. Prefixing ""
-                ' turns each cell into text, and null cells become empty text.
+                    "WHERE 利用者=? And 利用日='月' And 開始=?", AutoCon)
+                ' OleDb parameters are positional, so these eight AddWithValue calls must stay in
+                ' the order of the ? marks, with the last two being the WHERE client and start.
+                ' Prefixing "" turns each cell into text, and null cells become empty text.
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(1).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(2).Value)
@@ -107,6 +108,7 @@ Partial Public Class 担当割当
                 ' The same 実施年月 from the combo box is written to every row of the day.
                 AutoCom.Parameters.AddWithValue("?", cbo実施年月0.Text)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
+                AutoCom.Parameters.AddWithValue("?", サービス受給者DataGridView.Rows(num).Cells(2).Value)
                 AutoCom.ExecuteNonQuery()
             Next
         End If
@@ -149,6 +151,8 @@ Partial Public Class 担当割当
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
                 If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
+                Else
+                    サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = ""
                 End If
             Next
 
@@ -162,7 +166,7 @@ Partial Public Class 担当割当
                     "介護スタッフ=?, " & _
                     "利用日='火', " & _
                     "実施年月=? " & _
-                    "WHERE 利用者=? And 利用日='火'", AutoCon)
+                    "WHERE 利用者=? And 利用日='火' And 開始=?", AutoCon)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(1).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(2).Value)
@@ -170,6 +174,7 @@ Partial Public Class 担当割当
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(4).Value)
                 AutoCom.Parameters.AddWithValue("?", cbo実施年月0.Text)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
+                AutoCom.Parameters.AddWithValue("?", サービス受給者DataGridView.Rows(num).Cells(2).Value)
                 AutoCom.ExecuteNonQuery()
             Next
         End If
@@ -213,6 +218,8 @@ Partial Public Class 担当割当
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
                 If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
+                Else
+                    サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = ""
                 End If
             Next
 
@@ -226,7 +233,7 @@ Partial Public Class 担当割当
                     "介護スタッフ=?, " & _
                     "利用日='水', " & _
                     "実施年月=? " & _
-                    "WHERE 利用者=? And 利用日='水'", AutoCon)
+                    "WHERE 利用者=? And 利用日='水' And 開始=?", AutoCon)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(1).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(2).Value)
@@ -234,6 +241,7 @@ Partial Public Class 担当割当
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(4).Value)
                 AutoCom.Parameters.AddWithValue("?", cbo実施年月0.Text)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
+                AutoCom.Parameters.AddWithValue("?", サービス受給者DataGridView.Rows(num).Cells(2).Value)
                 AutoCom.ExecuteNonQuery()
             Next
         End If
@@ -277,6 +285,8 @@ Partial Public Class 担当割当
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
                 If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
+                Else
+                    サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = ""
                 End If
             Next
 
@@ -290,7 +300,7 @@ Partial Public Class 担当割当
                     "介護スタッフ=?, " & _
                     "利用日='木', " & _
                     "実施年月=? " & _
-                    "WHERE 利用者=? And 利用日='木'", AutoCon)
+                    "WHERE 利用者=? And 利用日='木' And 開始=?", AutoCon)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(1).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(2).Value)
@@ -298,6 +308,7 @@ Partial Public Class 担当割当
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(4).Value)
                 AutoCom.Parameters.AddWithValue("?", cbo実施年月0.Text)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
+                AutoCom.Parameters.AddWithValue("?", サービス受給者DataGridView.Rows(num).Cells(2).Value)
                 AutoCom.ExecuteNonQuery()
             Next
         End If
@@ -340,6 +351,8 @@ Partial Public Class 担当割当
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
                 If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
+                Else
+                    サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = ""
                 End If
             Next
 
@@ -353,7 +366,7 @@ Partial Public Class 担当割当
                     "介護スタッフ=?, " & _
                     "利用日='金', " & _
                     "実施年月=? " & _
-                    "WHERE 利用者=? And 利用日='金'", AutoCon)
+                    "WHERE 利用者=? And 利用日='金' And 開始=?", AutoCon)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(1).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(2).Value)
@@ -361,6 +374,7 @@ Partial Public Class 担当割当
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(4).Value)
                 AutoCom.Parameters.AddWithValue("?", cbo実施年月0.Text)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
+                AutoCom.Parameters.AddWithValue("?", サービス受給者DataGridView.Rows(num).Cells(2).Value)
                 AutoCom.ExecuteNonQuery()
             Next
         End If
@@ -403,6 +417,8 @@ Partial Public Class 担当割当
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
                 If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
+                Else
+                    サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = ""
                 End If
             Next
 
@@ -416,7 +432,7 @@ Partial Public Class 担当割当
                     "介護スタッフ=?, " & _
                     "利用日='土', " & _
                     "実施年月=? " & _
-                    "WHERE 利用者=? And 利用日='土'", AutoCon)
+                    "WHERE 利用者=? And 利用日='土' And 開始=?", AutoCon)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(1).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(2).Value)
@@ -424,6 +440,7 @@ Partial Public Class 担当割当
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(4).Value)
                 AutoCom.Parameters.AddWithValue("?", cbo実施年月0.Text)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
+                AutoCom.Parameters.AddWithValue("?", サービス受給者DataGridView.Rows(num).Cells(2).Value)
                 AutoCom.ExecuteNonQuery()
             Next
         End If
@@ -466,6 +483,8 @@ Partial Public Class 担当割当
                 Dim Shuryo As DateTime = TimeSerial(Hour(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Minute(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value), Second(サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(2).Value))
                 If Shuryo > Kaishi Then
                     サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = サービス受給者DataGridView.Rows(num).Cells(4).Value
+                Else
+                    サービス受給者DataGridView.Rows(AutoDtstaff.Rows.Count + num).Cells(4).Value = ""
                 End If
             Next
 
@@ -479,7 +498,7 @@ Partial Public Class 担当割当
                     "介護スタッフ=?, " & _
                     "利用日='日', " & _
                     "実施年月=? " & _
-                    "WHERE 利用者=? And 利用日='日'", AutoCon)
+                    "WHERE 利用者=? And 利用日='日' And 開始=?", AutoCon)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(1).Value)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(2).Value)
@@ -487,6 +506,7 @@ Partial Public Class 担当割当
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(4).Value)
                 AutoCom.Parameters.AddWithValue("?", cbo実施年月0.Text)
                 AutoCom.Parameters.AddWithValue("?", "" & サービス受給者DataGridView.Rows(num).Cells(0).Value)
+                AutoCom.Parameters.AddWithValue("?", サービス受給者DataGridView.Rows(num).Cells(2).Value)
                 AutoCom.ExecuteNonQuery()
             Next
         End If

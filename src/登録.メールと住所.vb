@@ -63,10 +63,11 @@ Partial Class 登録
                 '該当するレコードが存在しなければ
                 If dt.Rows.Count = 0 Then
                     Try
-                        ' Only the SMTP column is filled on the new row before the TableAdapter
-                        ' writes it out.
+                        ' Only the office number and SMTP columns are filled on the new row before
+                        ' the TableAdapter writes it out.
                         Dim 登録行 As わりあてーる体験版_H21FY_DataSet.事業者登録Row
                         登録行 = わりあてーる体験版_H21FY_DataSet.事業者登録.New事業者登録Row()
+                        登録行("居宅サービス事業所番号") = txt事業所番号.Text
                         登録行.SMTP = txtSMTP.Text
                         わりあてーる体験版_H21FY_DataSet.事業者登録.Add事業者登録Row(登録行)
                         事業者登録TableAdapter.Update(わりあてーる体験版_H21FY_DataSet.事業者登録)

@@ -10,7 +10,7 @@ Partial Public Class 登録
         ' lookups below read them.
         Me.BindingNavigatorMovePreviousItem.PerformClick()
 
-        Dim con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
         If con.State = ConnectionState.Open Then
             con.Close()
         End If
@@ -185,6 +185,7 @@ Partial Public Class 登録
                 rdo女.Checked = True
             End If
         End If
+        End Using
 
     End Sub
 
@@ -196,7 +197,7 @@ Partial Public Class 登録
         ' This runs before the lookups so they read the first record's name.
         Me.BindingNavigatorMoveFirstItem.PerformClick()
 
-        Dim con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
+        Using con As New OleDb.OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=C:\わりあてーる体験版\わりあてーる体験版_H21FY_.mdb")
         If con.State = ConnectionState.Open Then
             con.Close()
         End If
@@ -343,6 +344,7 @@ Partial Public Class 登録
                 rdo女.Checked = True
             End If
         End If
+        End Using
 
     End Sub
 
@@ -366,9 +368,9 @@ Partial Public Class 登録
 
                 ada.Fill(DT)
 
-                ' The proposed number is the row count plus one. With 5 providers stored, it
-                ' proposes 6.
-                txt介護支援事業者整理番号.Text = DT.Rows.Count + 1
+                ' The proposed number is the highest stored number plus one, or 1 when none is
+                ' stored. With providers 1, 3 and 4 stored, it proposes 5.
+                txt介護支援事業者整理番号.Text = Val(DT.Compute("Max(整理番号)", "").ToString) + 1
 
             End If
 
@@ -393,8 +395,8 @@ Partial Public Class 登録
                         Me.cbo実施年月.Text = "H" & Date.Now.Year - 1988 & "." & Date.Now.Month
                     End If
 
-                    ' Like the provider number, this is the staff row count plus one.
-                    txt実施者整理番号.Text = DT.Rows.Count + 1
+                    ' Like the provider number, this is the highest staff number plus one.
+                    txt実施者整理番号.Text = Val(DT.Compute("Max(整理番号)", "").ToString) + 1
 
                     chk出勤日月.Checked = False
                     chk出勤日火.Checked = False
@@ -429,9 +431,9 @@ Partial Public Class 登録
                         Me.txt実施年月1.Text = "H" & Date.Now.Year - 1988 & "." & Date.Now.Month
                     End If
 
-                    ' The client number is the row count plus one. With 12 clients stored, it
-                    ' proposes 13.
-                    txt整理番号.Text = DT.Rows.Count + 1
+                    ' The client number is the highest client number plus one. With clients 1
+                    ' to 12 stored, it proposes 13.
+                    txt整理番号.Text = Val(DT.Compute("Max(整理番号)", "").ToString) + 1
 
                     chk利用日月.Checked = False
                     chk利用日火.Checked = False

@@ -42,7 +42,13 @@ Public Class J02_OfficeMail
                  Assert.Equal(2, rows.Count)
                  Assert.Equal("1371501234", rows(0)(0))
                  Assert.Equal("localhost", rows(0)(1))
-                 Assert.Equal("smtp.new.example", rows(1)(1))
+                 Assert.Equal({"1379999999", "smtp.new.example"}, {rows(1)(0), rows(1)(1)})
+                 ' A second Enter finds that row and updates it.
+                 f.txtSMTP.Text = "smtp2.new.example"
+                 Answer(Sub() Fire(f.txtSMTP, "KeyDown", New KeyEventArgs(Keys.Enter)))
+                 rows = Query("SELECT 居宅サービス事業所番号, SMTP FROM 事業者登録 ORDER BY rowid").Rows
+                 Assert.Equal(2, rows.Count)
+                 Assert.Equal({"1379999999", "smtp2.new.example"}, {rows(1)(0), rows(1)(1)})
              End Sub)
     End Sub
 End Class

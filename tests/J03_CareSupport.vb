@@ -20,6 +20,10 @@ Public Class J03_CareSupport
     ' >* on each tab: the new blank record is the one shown, so the proposed number lands on it, not on the record shown before.
     <Fact> Public Sub AddNewShowsABlankRecordOnEachTab()
         OnUi(Sub()
+                 ' Row 2 of each table deleted: the numbers proposed follow the highest one.
+                 For Each table In {"介護支援事業者", "サービス実施者", "サービス受給者"}
+                     Query("DELETE FROM " & table & " WHERE 整理番号=2")
+                 Next
                  Dim f = Start()
                  Dim g = f.介護支援事業者DataGridView
                  Answer(Sub() f.cmdUpdate.PerformClick())
@@ -28,8 +32,8 @@ Public Class J03_CareSupport
                  Assert.Equal("5", f.txt介護支援事業者整理番号.Text)
                  f.txt介護支援事業者整理番号.Focus()
                  f.txt介護支援事業所名.Focus()
-                 Assert.Equal({"1", "2", "3", "4", "5"}, g.Rows.Cast(Of DataGridViewRow).Take(5).Select(Function(r) CStr(r.Cells(0).FormattedValue)))
-                 Assert.Equal(4, g.CurrentRow.Index)
+                 Assert.Equal({"1", "3", "4", "5"}, g.Rows.Cast(Of DataGridViewRow).Take(4).Select(Function(r) CStr(r.Cells(0).FormattedValue)))
+                 Assert.Equal(3, g.CurrentRow.Index)
 
                  f.TabControl1.SelectedIndex = 2
                  f.btnAddNew.PerformClick()

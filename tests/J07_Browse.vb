@@ -10,10 +10,17 @@ Public Class J07_Browse
                  Assert.Equal("みどりケアプランセンター", f.txt介護支援事業所名.Text)
                  f.btnLast.PerformClick()
                  Assert.Equal("さくら地域包括支援センター", f.txt介護支援事業所名.Text)
+                 ' < and << leave no handle open on the database file.
+                 Dim databaseHandles = Function()
+                                           Shell("bash -c ""ls -l /proc/$PPID/fd | grep -c H21FY_.mdb > handles.txt""", AppWinStyle.Hide, True)
+                                           Return File.ReadAllText("handles.txt")
+                                       End Function
+                 Dim before = databaseHandles()
                  f.btnPrevious.PerformClick()
                  Assert.Equal("けやき介護相談室", f.txt介護支援事業所名.Text)
                  f.btnFirst.PerformClick()
                  Assert.Equal("こぶし居宅介護支援センター", f.txt介護支援事業所名.Text)
+                 Assert.Equal(before, databaseHandles())
 
                  f.TabControl1.SelectedIndex = 1
                  f.btnNext.PerformClick()

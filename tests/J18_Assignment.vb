@@ -18,6 +18,15 @@ Friend Module AssignmentScreen
         Return Query("SELECT 介護スタッフ FROM 割当表 WHERE 利用日=? ORDER BY 番号", day).Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString()).ToArray()
     End Function
 
+    ' 田中キヨ's 月 visits as service, start and staff; AddSecondVisit gives her one more at 17:00.
+    Sub AddSecondVisit()
+        Query("INSERT INTO 割当表 VALUES (1, '田中キヨ', '生活援助２', '17:00:00', '17:30:00', '木村和子', '月', 'H27.04')")
+    End Sub
+
+    Function Visits() As String()
+        Return Query("SELECT サービス内容, substr(開始, 1, 5), 介護スタッフ FROM 割当表 WHERE 利用者='田中キヨ' AND 利用日='月' ORDER BY 開始").Rows.Cast(Of DataRow).Select(Function(r) String.Join(" ", r.ItemArray)).ToArray()
+    End Function
+
     ' 手動割当 as a user does it: the first click (on the client cell) gives the hint and opens the staff list,
     ' then the staff member is chosen, the staff cell selected and 手動割当 clicked again, answered 「はい」.
     Function Reassign(f As 担当割当, row As Integer, staffIndex As Integer) As List(Of String)
@@ -74,9 +83,9 @@ Public Class J19_AutomaticAssignment
              End Sub)
     End Sub
 
-    ' Sunday: 小林健二 ends 伊藤ハル at 10:30; 山口清 starts at 15:30, 300 minutes later. 山口清 is first given to
-    ' 松本由紀 by hand, so whether 自動割当 hands the visit on to 小林健二 shows in 割当表: only when the previous
-    ' end plus the travel minutes is before the next start.
+    ' Sunday: 小林健二 ends 伊藤ハル at 10:30; 山口清 starts at 15:30, 300 minutes later. 自動割当 hands the visit
+    ' on to 小林健二 only when the previous end plus the travel minutes is before the next start; else it leaves
+    ' the visit without staff, not with 松本由紀, given it by hand before.
     <Fact> Public Sub ReusesStaffOnlyWhenEndPlusTravelIsBeforeTheNextStart()
         OnUi(Sub()
                  Dim f = Open()
@@ -85,15 +94,32 @@ Public Class J19_AutomaticAssignment
                  Assert.Equal({"小林健二", "松本由紀", "松本由紀"}, Staff("日"))
                  f.cbo移動時間.Text = "300"
                  f.btn自動割当.PerformClick()
-                 Assert.Equal({"小林健二", "松本由紀", "松本由紀"}, Staff("日"))
+                 Assert.Equal({"小林健二", "松本由紀", ""}, Staff("日"))
                  f.cbo移動時間.Text = "299"
                  f.btn自動割当.PerformClick()
                  Assert.Equal({"小林健二", "松本由紀", "小林健二"}, Staff("日"))
              End Sub)
     End Sub
+
+    <Fact> Public Sub WritesEachOfAClientsVisitsOfTheDayToItsOwnRow()
+        OnUi(Sub()
+                 AddSecondVisit()
+                 Dim f = Open()
+                 f.btn自動割当.PerformClick()
+                 Assert.Equal({"身体介護２ 09:00 木村和子", "生活援助２ 17:00 中島美穂"}, Visits())
+             End Sub)
+    End Sub
 End Class
 
 Public Class J20_ManualAssignment
+    <Fact> Public Sub SavesEachOfAClientsVisitsOfTheDayToItsOwnRow()
+        OnUi(Sub()
+                 AddSecondVisit()
+                 Reassign(Open(), 0, 2)
+                 Assert.Equal({"身体介護２ 09:00 松本由紀", "生活援助２ 17:00 木村和子"}, Visits())
+             End Sub)
+    End Sub
+
     <Fact> Public Sub TheStaffCellTakesTheChosenStaffAndAnotherColumnOnlyGivesItsMessage()
         OnUi(Sub()
                  Dim f = Open()
@@ -106,6 +132,11 @@ Public Class J20_ManualAssignment
                  Assert.Equal({"「木村和子」　を「中島美穂」に変更します。" & vbCrLf & "よろしいですか？"}, Answer(Sub() f.btn手動割当.PerformClick(), DialogResult.Yes))
                  Assert.Equal("中島美穂", grid.Rows(3).Cells(4).Value)
                  Assert.Equal({"木村和子", "中島美穂", "松本由紀", "中島美穂"}, Staff("月"))
+                 ' 中島美穂 no longer works 月 (changed on 登録 through 戻る): choosing her from the list leaves the hours.
+                 Query("UPDATE サービス実施者 SET 出勤日月=0 WHERE 氏名='中島美穂'")
+                 f.cboサービス実施者.SelectedIndex = 0
+                 f.cboサービス実施者.SelectedIndex = 1
+                 Assert.Equal("08:30", f.txt開始.Text)
              End Sub)
     End Sub
 End Class

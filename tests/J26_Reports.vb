@@ -57,6 +57,21 @@ Public Class J26_WeeklyShift
                  Assert.Contains("<td rowspan=""3"" colspan=""2"">月</td><td>木村和子</td>", page)
                  Assert.Contains("8:30 ～ 17:30", page)
                  Assert.Contains("background-color", page)
+                 ' Six staff on 日, more than on 月 and 火: the sizes still follow 月 and 火.
+                 Query("INSERT INTO サービス実施者 (整理番号, 氏名, 勤務時間開始, 勤務時間終了, 出勤日日) VALUES (5, '日曜一', '09:00:00', '17:00', 1), (6, '日曜二', '09:00:00', '17:00', 1), (7, '日曜三', '09:00:00', '17:00', 1), (8, '日曜四', '09:00:00', '17:00', 1)")
+                 Using wb As New XLWorkbook(MakeReport(f.Button8, "週間シフト表(H27.04).xlsx"))
+                     Assert.Equal({"あおば訪問介護ステーション", "21", ""}, {wb.Worksheet(1).Cell("B38").GetString(), CStr(wb.Worksheet(1).Row(5).Height), wb.Worksheet(1).Cell(4, 72).GetString()})
+                 End Using
+                 ' 土 with one staff member and 日 with none: 土 keeps its label.
+                 Query("UPDATE サービス実施者 SET 出勤日日=0")
+                 Query("UPDATE サービス実施者 SET 出勤日土=0 WHERE 氏名='中島美穂'")
+                 Using wb As New XLWorkbook(MakeReport(f.Button8, "週間シフト表(H27.04).xlsx"))
+                     Assert.Equal({"土", "小林健二"}, {wb.Worksheet(1).Cell(18, 1).GetString(), wb.Worksheet(1).Cell(18, 3).GetString()})
+                 End Using
+                 ' Without the template nothing is saved, and both steps say so.
+                 IO.File.Delete("C:/わりあてーる体験版/週間シフト表.xltx")
+                 Dim texts = Answer(Sub() f.Button8.PerformClick(), DialogResult.Yes)
+                 Assert.Equal({"保存が失敗しました", "保存が失敗しました"}, texts.Skip(1).Select(Function(t) t.Split(vbCr)(0)))
              End Sub)
     End Sub
 End Class
@@ -84,6 +99,10 @@ Public Class J27_Plan
                      Dim ws = wb.Worksheet(1)
                      Assert.Equal({"渡辺正男", "田中キヨ", "", ""}, {ws.Cell("A18").GetString(), ws.Cell("A19").GetString(), ws.Cell("A31").GetString(), ws.Cell("G31").GetString()})
                  End Using
+                 ' Without the template nothing is saved, and a message says so.
+                 IO.File.Delete("C:/わりあてーる体験版/実施計画表.xltx")
+                 Dim texts = Answer(Sub() f.Button9.PerformClick(), DialogResult.Yes)
+                 Assert.Equal({"保存が失敗しました"}, texts.Skip(1).Select(Function(t) t.Split(vbCr)(0)))
              End Sub)
     End Sub
 End Class
