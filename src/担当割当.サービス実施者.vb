@@ -24,8 +24,8 @@ Partial Public Class 担当割当
                 adapterクエリ月.SelectCommand.Parameters.AddWithValue("?", Me.cboサービス実施者.Text)
                 Dim dtクエリ月 As New DataTable()
                 adapterクエリ月.Fill(dtクエリ月)
-                If dtクエリ月.Rows.Count > 0 Then
                 ' If no row matches, every field is left as it was.
+                If dtクエリ月.Rows.Count > 0 Then
                 Me.txt開始.Text = dtクエリ月.Rows(0).Item("勤務時間開始")
                 Me.txt終了.Text = dtクエリ月.Rows(0).Item("勤務時間終了")
                 ' The 介護 time fields start out equal to the shift times read above.
